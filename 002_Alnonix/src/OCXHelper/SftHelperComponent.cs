@@ -145,7 +145,7 @@ namespace Alnonix.OCXHelper
             Image oImage;
 
             // Width and Height are the image size in pixels.
-            Object oImageObj = Marshal.GetTypedObjectForIUnknown(imgIUnknown, typeof(Image));
+            Object oImageObj = Marshal.GetObjectForIUnknown(imgIUnknown);
             oImage = (Image)oImageObj;
             w = oImage.Width;
             h = oImage.Height;

@@ -1,0 +1,119 @@
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's own Main once, on one UI thread that every test shares (the VB default form
+''' instances such as FrmMainWin99 belong to the thread that made them), and answers the modal
+''' dialogs that appear while a test runs.
+''' </summary>
+Public Module Ui
+    Private UiThread As Thread
+    Private Marshal As Control
+    Private ReadOnly Ready As New ManualResetEvent(False)
+    Private ReadOnly Answers As New Queue(Of Action(Of Form))
+    Private ReadOnly Busy As New HashSet(Of Form)
+
+    ''' <summary>The titles of the dialogs answered so far, oldest first.</summary>
+    Public ReadOnly Dialogs As New List(Of String)
+
+    ''' <summary>The folder of the built program and its data files.</summary>
+    Public ReadOnly AppDir As String = AppDomain.CurrentDomain.BaseDirectory
+
+    ''' <summary>
+    ''' Starts the program as a user would, once: the defaults folder setting points at the shipped
+    ''' files, as the installer sets it, and Main runs until its window waits for input.
+    ''' </summary>
+    Public Sub StartProgram()
+        SyncLock Ready
+            If UiThread Is Nothing Then
+                SaveSetting("KS24", "Preferences", "Def_file_locs", AppDir)
+                SaveSetting("KS24", "Preferences", "ShowSplash", "False")
+                UiThread = New Thread(AddressOf RunMain) With {.IsBackground = True}
+                UiThread.SetApartmentState(ApartmentState.STA)
+                UiThread.Start()
+            End If
+        End SyncLock
+        If Not Ready.WaitOne(180000) Then Throw New TimeoutException("Main did not reach its window.")
+    End Sub
+
+    Private Sub RunMain()
+        Marshal = New Control()
+        Marshal.CreateControl()
+        Dim tick As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tick.Tick, AddressOf OnTick
+        tick.Start()
+        GARVANEX_KS_Utilities.Main()
+    End Sub
+
+    Private Sub OnTick(sender As Object, e As EventArgs)
+        Dim open = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim dialog = open.FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Busy.Contains(f))
+        If dialog IsNot Nothing Then
+            Answer1(dialog)
+        ElseIf open.Any(Function(f) f.Name = "frmStartUpForm" AndAlso f.Visible) AndAlso Not open.Any(Function(f) f.Modal) Then
+            Ready.Set()
+        End If
+    End Sub
+
+    Private Sub Answer1(dialog As Form)
+        Dim act As Action(Of Form) = Nothing
+        SyncLock Answers
+            Dialogs.Add(dialog.Text)
+            If Answers.Count > 0 Then act = Answers.Dequeue()
+        End SyncLock
+        If act Is Nothing Then act = Sub(f) f.Close()
+        Busy.Add(dialog)
+        ' The answer runs after this tick returns, so a dialog it opens gets its own answer.
+        Marshal.BeginInvoke(Sub()
+                                Try
+                                    act(dialog)
+                                Finally
+                                    Busy.Remove(dialog)
+                                End Try
+                            End Sub)
+    End Sub
+
+    ''' <summary>Answers the next message box or dialog with this result.</summary>
+    Public Sub Answer(result As DialogResult)
+        OnDialog(Sub(f) f.DialogResult = result)
+    End Sub
+
+    ''' <summary>Answers the next dialog by acting on its form (dialogs not queued are closed).</summary>
+    Public Sub OnDialog(act As Action(Of Form))
+        SyncLock Answers
+            Answers.Enqueue(act)
+        End SyncLock
+    End Sub
+
+    ''' <summary>Runs code on the program's UI thread, after Main has started the program.</summary>
+    Public Sub Run(act As Action)
+        StartProgram()
+        Dim failure As Exception = Nothing
+        Marshal.Invoke(Sub()
+                           Try
+                               act()
+                           Catch ex As Exception
+                               failure = ex
+                           End Try
+                       End Sub)
+        SyncLock Answers
+            Answers.Clear()
+        End SyncLock
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    Public Function Run(Of T)(f As Func(Of T)) As T
+        Dim result As T
+        Run(Sub() result = f())
+        Return result
+    End Function
+
+    ''' <summary>The text of the workbook cell under a defined name.</summary>
+    Public Function Cell(name As String) As String
+        Return Run(Function()
+                       F1Book1.Selection = F1Book1.DefinedName(name)
+                       Return F1Book1.CtlText
+                   End Function)
+    End Function
+End Module
