@@ -8,7 +8,7 @@ dotnet build tests/Alnonix.Tests/Alnonix.Tests.csproj -nologo -v q -clp:ErrorsOn
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 out=$(mktemp -d)
 # A fresh home keeps the per-user settings of earlier runs out of the tests.
-export HOME="$out/home" MONO_IOMAP=all ZENLELIA_PRINTER_FILE="$out/printer.txt"
+export LANG=en_US.UTF-8 HOME="$out/home" MONO_IOMAP=all ZENLELIA_PRINTER_FILE="$out/printer.txt"
 mkdir -p "$HOME"
 for dll in tests/ZENLELIA.Tests/bin/Debug/net48/ZENLELIA.Tests.dll tests/Alnonix.Tests/bin/Debug/net48/Alnonix.Tests.dll; do
   name=$(basename "$dll" .dll)

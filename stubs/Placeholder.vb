@@ -1,1 +1,0 @@
-' Stand-ins for outside components; see README.md.
