@@ -501,7 +501,14 @@ Namespace AxVCF150
                         If oCell Is Nothing Then Continue For
                         If oCell.TopBorder Then g.DrawLine(Pens.Black, oRect.Left, y, oRect.Right, y)
                         Dim d As Double
-                        g.DrawString(ShownText(oCell), oFont, Brushes.Black, oRect, If(Double.TryParse(oCell.Value, NumberStyles.Float, CultureInfo.InvariantCulture, d), oRight, oLeft))
+                        Dim bNumber As Boolean = Double.TryParse(oCell.Value, NumberStyles.Float, CultureInfo.InvariantCulture, d)
+                        ' Text runs on over the empty cells to its right, as in a spreadsheet.
+                        Dim oText As Rectangle = oRect
+                        Dim nNext As Integer = c(0) + 1
+                        Do While Not bNumber AndAlso nNext <= MaxCol AndAlso ShownText(mBook.Cell(nRow, nNext)) = "" AndAlso oText.Right < ClientSize.Width
+                            oText.Width += CInt(ColWidth(nNext) * k) : nNext += 1
+                        Loop
+                        g.DrawString(ShownText(oCell), oFont, Brushes.Black, oText, If(bNumber, oRight, oLeft))
                     Next
                     y += nHeight : nRow += 1
                 Loop
