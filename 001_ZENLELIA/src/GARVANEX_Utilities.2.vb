@@ -120,7 +120,7 @@ Partial Module GARVANEX_Utilities
                         Select Case vCellContent
                             Case "M" : oCombo.SelectedIndex = 0
                             Case "F" : oCombo.SelectedIndex = 1
-                            Case Else : oCombo.SelectedIndex = 3
+                            Case Else : oCombo.SelectedIndex = 2
                         End Select
                     ElseIf (oCombo.Name = "CHILD1CLAIMEDBY" Or oCombo.Name = "CHILD2CLAIMEDBY" Or
                                 oCombo.Name = "CHILD3CLAIMEDBY" Or oCombo.Name = "CHILD4CLAIMEDBY" Or

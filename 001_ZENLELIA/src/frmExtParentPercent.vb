@@ -252,19 +252,19 @@ Friend Class frmExtParentPercent
         num = GetSpecificField("RESIDENTIAL")
 
         If num = "M" Or num = "F" Then
-            ' The percentage is written exactly as displayed, with no sign flip. CDbl raises an
-            ' error if TextDisplay is not numeric.
-            ResetFieldInF1Book("NONDIVEPTAPCT", CStr(CDbl(PTADJPERCENT.TextDisplay)), True)
+            ' The percentage is written with its sign flipped back. CDbl raises an error if
+            ' TextDisplay is not numeric.
+            ResetFieldInF1Book("NONDIVEPTAPCT", CStr(-CDbl(PTADJPERCENT.TextDisplay)), True)
         Else
 
             ' Only the columns shown on load are written. A parent whose selector is not at index
             ' 1 keeps the stored value.
             If frmMainWin99.EQUALTIMEDK.SelectedIndex = 1 Then
-                ResetFieldInF1Book("MOMEPTAPCT", CStr(CDbl(PTMOMADJPERCENTDK.TextDisplay)), True)
+                ResetFieldInF1Book("MOMEPTAPCT", CStr(-CDbl(PTMOMADJPERCENTDK.TextDisplay)), True)
             End If
 
             If frmMainWin99.EQUALTIMEMK.SelectedIndex = 1 Then
-                ResetFieldInF1Book("DADEPTAPCT", CStr(CDbl(PTDADADJPERCENTMK.TextDisplay)), True)
+                ResetFieldInF1Book("DADEPTAPCT", CStr(-CDbl(PTDADADJPERCENTMK.TextDisplay)), True)
             End If
         End If
 
@@ -305,12 +305,12 @@ Friend Class frmExtParentPercent
 		'Determine maximum support for this reason.
 		max = "50"
 
-        If CDbl(PTADJPERCENT.TextDisplay) > 50 Then
+        If Val(PTADJPERCENT.TextDisplay) > 50 Then
             ' MsgBoxStyle.Question only sets the icon. The box has a single OK button, so the user
             ' cannot decline.
             MsgBox("WARNING: A percentage > 50% is not in accordance with the guidelines", MsgBoxStyle.Question, "Invalid entry")
 
-        ElseIf CDbl(PTADJPERCENT.TextDisplay) < 0 Then
+        ElseIf Val(PTADJPERCENT.TextDisplay) < 0 Then
             ' max is used only in this message text. The limit compared against is the literal 50
             ' above.
             MsgBox("Enter number between 0 and " & max, MsgBoxStyle.Question, "Invalid entry")
@@ -358,10 +358,10 @@ Friend Class frmExtParentPercent
 		'Determine maximum support for this reason.
 		max = "50"
 		
-        If CDbl(PTDADADJPERCENTMK.TextDisplay) > 50 Then
+        If Val(PTDADADJPERCENTMK.TextDisplay) > 50 Then
             MsgBox("WARNING: A percentage > 50% is not in accordance with the guidelines", MsgBoxStyle.Question, "Invalid entry")
 
-        ElseIf CDbl(PTDADADJPERCENTMK.TextDisplay) < 0 Then
+        ElseIf Val(PTDADADJPERCENTMK.TextDisplay) < 0 Then
             MsgBox("Enter number between 0 and " & max, MsgBoxStyle.Question, "Invalid entry")
         End If
 		eventArgs.Cancel = Cancel
@@ -399,10 +399,10 @@ Friend Class frmExtParentPercent
         'Determine maximum support for this reason.
         max = "50"
 
-        If CDbl(PTMOMADJPERCENTDK.TextDisplay) > 50 Then
+        If Val(PTMOMADJPERCENTDK.TextDisplay) > 50 Then
             MsgBox("WARNING: A percentage > 50% is not in accordance with the guidelines", MsgBoxStyle.Question, "Invalid entry")
 
-        ElseIf CDbl(PTMOMADJPERCENTDK.TextDisplay) < 0 Then
+        ElseIf Val(PTMOMADJPERCENTDK.TextDisplay) < 0 Then
             MsgBox("Enter number between 0 and " & max, MsgBoxStyle.Question, "Invalid entry")
         End If
         eventArgs.Cancel = Cancel

@@ -110,7 +110,7 @@ Friend Class frmParentPercent
 				_Label2_1.Visible = True
 				lblMOMLINED5.Text = VB6.Format(GetSpecificField("MOMLINED4DK"), "#0.0")
 				If IsNumeric(GetSpecificField("PTMOMADJPERCENTDK")) Then
-					PTMOMADJPERCENTDK.Text = VB6.Format((GetSpecificField("PTMOMADJPERCENTDK")), "#0.0")
+					PTMOMADJPERCENTDK.Text = VB6.Format(-(GetSpecificField("PTMOMADJPERCENTDK")), "#0.0")
 				Else : PTMOMADJPERCENTDK.Text = CStr(0)
 				End If
 
@@ -143,7 +143,7 @@ Friend Class frmParentPercent
 				_Label2_0.Visible = True
 				lblDADLINED5.Text = VB6.Format(GetSpecificField("DADLINED4MK"), "#0.0")
 				If IsNumeric(GetSpecificField("PTDADADJPERCENTMK")) Then
-					PTDADADJPERCENTMK.Text = VB6.Format((GetSpecificField("PTDADADJPERCENTMK")), "#0.0")
+					PTDADADJPERCENTMK.Text = VB6.Format(-(GetSpecificField("PTDADADJPERCENTMK")), "#0.0")
 				Else : PTDADADJPERCENTMK.Text = CStr(0)
 				End If
 
