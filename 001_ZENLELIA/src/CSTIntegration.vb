@@ -133,10 +133,10 @@ Module CSTIntegration
                                             fCSTwin.fpSpread1.Col = 3
                                             fCSTwin.fpSpread1.Text = GetStringDate(sOutData(iCaseIDX))
                                         Case "lastmod"
-                                            fCSTwin.fpSpread1.Col = 4
+                                            fCSTwin.fpSpread1.Col = 5
                                             fCSTwin.fpSpread1.Text = GetStringDate(sOutData(iCaseIDX))
                                         Case "lastcalc"
-                                            fCSTwin.fpSpread1.Col = 5
+                                            fCSTwin.fpSpread1.Col = 4
                                             fCSTwin.fpSpread1.Text = GetStringDate(sOutData(iCaseIDX))
                                         Case "program"
                                             fCSTwin.fpSpread1.Col = 6
@@ -474,7 +474,7 @@ Error_Handler:
 
             iMonth = CStr(Month(sDate))
             iYear = CStr(Year(sDate))
-            iDay = CStr(Day(sDate))
+            iDay = CStr(Microsoft.VisualBasic.Day(sDate))
             iHour = CStr(Hour(sDate))
             iMinute = CStr(Minute(sDate))
             iSecond = CStr(Second(sDate))

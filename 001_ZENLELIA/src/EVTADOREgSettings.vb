@@ -456,4 +456,24 @@ err_BSE_GetSetting:
 		ISNetworkversion = False
 		writeLogItem("ISNetworkversion ERROR:" & Err.Number & Err.Description, False)
 	End Function
+	
+	'Win32 declarations used above (the HKEY_LOCAL_MACHINE and RegOpenKeyEx/RegQueryValueEx/RegCloseKey ones are in InitRegSettings)
+	Public Const KEY_ALL_ACCESS As Integer = &HF003F
+	Public Const REG_SZ As Integer = 1
+	Public Const VER_PLATFORM_WIN32s As Integer = 0
+	Public Const VER_PLATFORM_WIN32_WINDOWS As Integer = 1
+	Public Const VER_PLATFORM_WIN32_NT As Integer = 2
+	Public Const VER_PLATFORM_WIN32_CE As Integer = 3
+	Public Structure OSVERSIONINFO
+		Public dwOSVersionInfoSize As Integer
+		Public dwMajorVersion As Integer
+		Public dwMinorVersion As Integer
+		Public dwBuildNumber As Integer
+		Public dwPlatformId As Integer
+		<System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=128)> Public szCSDVersion As String
+	End Structure
+	Public Declare Function GetVersionExA Lib "kernel32" (ByRef lpVersionInformation As OSVERSIONINFO) As Integer
+	Public Declare Function RegCreateKeyEx Lib "advapi32.dll" Alias "RegCreateKeyExA" (ByVal hKey As Integer, ByVal lpSubKey As String, ByVal Reserved As Integer, ByVal lpClass As String, ByVal dwOptions As Integer, ByVal samDesired As Integer, ByRef lpSecurityAttributes As SECURITY_ATTRIBUTES, ByRef phkResult As Integer, ByRef lpdwDisposition As Integer) As Integer
+	Public Declare Function RegSetValueExString Lib "advapi32.dll" Alias "RegSetValueExA" (ByVal hKey As Integer, ByVal lpValueName As String, ByVal Reserved As Integer, ByVal dwType As Integer, ByVal lpValue As String, ByVal cbData As Integer) As Integer
+	Public Declare Function RegDeleteValueEx Lib "advapi32.dll" Alias "RegDeleteValueA" (ByVal hKey As Integer, ByVal lpValueName As String) As Integer
 End Module

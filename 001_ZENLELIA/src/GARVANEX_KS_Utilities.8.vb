@@ -277,7 +277,7 @@ ContinueLoading:
 
         writeLogItem("Beginning to search for latest *BS file", False)
 
-        Call get_latest_VTS()
+        Call get_latest_KS2012_VTS()
 
         lStep = lStep + 1
         SetControlVisibility()
@@ -560,6 +560,7 @@ ContinueLoading:
         On Error GoTo 0
 
         frmStartUpForm.Visible = True
+        System.Windows.Forms.Application.Run(FrmMainWin99)
 
         Exit Sub
 

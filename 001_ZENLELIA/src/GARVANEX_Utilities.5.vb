@@ -3,7 +3,6 @@ Option Explicit On
 
 Partial Module GARVANEX_Utilities
 
-    Public Const CIENCRPWD As String = "<ENCRYPTION_PASSWORD>"
     Public gRepaintOff As Boolean
     Public gbTemp As Boolean
     

@@ -122,7 +122,7 @@ Friend Class frmPageSetup
 	
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
         ' Defaults depend on the first two characters of gsVersion: KS, MO, or anything else.
-        If Left(gsVersion, 2) = "KS" Then
+        If Microsoft.VisualBasic.Left(gsVersion, 2) = "KS" Then
             Check1.CheckState = System.Windows.Forms.CheckState.Checked
             gtnPrintScale.Text = 400
             gtnTopMargin.Text = 1
@@ -131,7 +131,7 @@ Friend Class frmPageSetup
             gtnLeftMargin.Text = 1 * 0.5
             gtnRightMargin.Text = 1 * 0.5
 
-        ElseIf Left(gsVersion, 2) = "MO" Then
+        ElseIf Microsoft.VisualBasic.Left(gsVersion, 2) = "MO" Then
             Check1.CheckState = System.Windows.Forms.CheckState.Checked
             gtnPrintScale.Text = 400
             gtnTopMargin.Text = 1
@@ -199,7 +199,7 @@ Friend Class frmPageSetup
         sUser = GARVANEX_Utilities.Get_sVersion
 		' settings Name, Key, Value , default value
 
-        If Left(gsVersion, 2) = "KS" Then
+        If Microsoft.VisualBasic.Left(gsVersion, 2) = "KS" Then
             ' The default applies only when the key is missing. These fallbacks are separate from
             ' the Defaults button values.
             gtnBottomMargin.Text = GetSetting(sUser, "Preferences", "BottomMargin", CStr(1))
@@ -213,7 +213,7 @@ Friend Class frmPageSetup
             ' Setting CheckState raises no event when the value doesn't change, so this call keeps
             ' the scale field's visibility in step with the loaded value.
             Check1_CheckStateChanged(Check1, New System.EventArgs())
-        ElseIf Left(gsVersion, 2) = "MO" Then
+        ElseIf Microsoft.VisualBasic.Left(gsVersion, 2) = "MO" Then
             gtnBottomMargin.Text = GetSetting(sUser, "Preferences", "BottomMargin", CStr(0.75))
             gtnTopMargin.Text = GetSetting(sUser, "Preferences", "TopMargin", CStr(1))
             gtnRightMargin.Text = GetSetting(sUser, "Preferences", "RightMargin", CStr(0.75))

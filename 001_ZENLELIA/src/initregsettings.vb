@@ -12,7 +12,7 @@ Module InitRegSettings
     '
 
     Private Const HKEY_CURRENT_USER As Int32 = &H80000001
-    Private Const HKEY_LOCAL_MACHINE As Int32 = &H80000002
+    Public Const HKEY_LOCAL_MACHINE As Int32 = &H80000002
     Private Const SYNCHRONIZE As Int32 = &H100000
     Private Const READ_CONTROL As Int32 = &H20000
     Private Const KEY_ENUMERATE_SUB_KEYS As Int32 = &H8
@@ -24,10 +24,10 @@ Module InitRegSettings
     ''' </summary>
     Private Const KEY_READ As Int32 = ((STANDARD_RIGHTS_READ Or &H1 Or KEY_ENUMERATE_SUB_KEYS Or KEY_NOTIFY) And (Not SYNCHRONIZE))
     Private Const REG_PRODUCT_KEY As String = "SOFTWARE\Microsoft\Windows NT\CurrentVersion"
-    Private Declare Function RegOpenKeyEx Lib "advapi32.dll" Alias "RegOpenKeyExA" (ByVal hKey As Int32, ByVal lpSubKey As String, ByVal ulOptions As Int32, ByVal samDesired As Int32, ByRef phkResult As Int32) As Int32
-    Private Declare Function RegQueryValueEx Lib "advapi32.dll" Alias "RegQueryValueExA" (ByVal hKey As Int32, ByVal lpValueName As String, ByVal lpReserved As Int32, ByRef lpType As Int32, ByVal lpData As String, ByRef lpcbData As Int32) As Int32
+    Public Declare Function RegOpenKeyEx Lib "advapi32.dll" Alias "RegOpenKeyExA" (ByVal hKey As Int32, ByVal lpSubKey As String, ByVal ulOptions As Int32, ByVal samDesired As Int32, ByRef phkResult As Int32) As Int32
+    Public Declare Function RegQueryValueEx Lib "advapi32.dll" Alias "RegQueryValueExA" (ByVal hKey As Int32, ByVal lpValueName As String, ByVal lpReserved As Int32, ByRef lpType As Int32, ByVal lpData As String, ByRef lpcbData As Int32) As Int32
     Private Declare Function RegQueryInfoKey Lib "advapi32.dll" Alias "RegQueryInfoKeyA" (ByVal hKey As Int32, ByVal lpClass As String, ByRef lpcbClass As Int32, ByVal lpReserved As Int32, ByRef lpcSubKeys As Int32, ByRef lpcbMaxSubKeyLen As Int32, ByRef lpcbMaxClassLen As Int32, ByRef lpcValues As Int32, ByRef lpcbMaxValueNameLen As Int32, ByRef lpcbMaxValueLen As Int32, ByRef lpcbSecurityDescriptor As Int32, ByRef lpftLastWriteTime As FILETIME) As Int32
-    Private Declare Function RegCloseKey Lib "advapi32.dll" (ByVal hKey As Int32) As Int32
+    Public Declare Function RegCloseKey Lib "advapi32.dll" (ByVal hKey As Int32) As Int32
     Private Structure FILETIME
         Dim dwLowDateTime As Int32
         Dim dwHighDateTime As Int32
@@ -41,7 +41,7 @@ Module InitRegSettings
     Public gbThinClient As Boolean    'for thin client when running on the server remote to the S: drive. ONLY WORKS
     'WITH ACCESS AND NETWORK VERSIONS
 
-    Dim a_BSInfo As BSInstallInfo
+    Dim a_BSInfo As New BSInstallInfo
     Public Const cEVALTYPE = "E"
     Public Const cTIMEBASEDTYPE = "T"
     Public Const cSTANDALONETYPE = "S"

@@ -18,7 +18,7 @@ Public Module Ui
     Public ReadOnly Dialogs As New List(Of String)
 
     ''' <summary>The folder of the built program and its data files.</summary>
-    Public ReadOnly AppDir As String = AppDomain.CurrentDomain.BaseDirectory
+    Public ReadOnly AppDir As String = IO.Path.GetDirectoryName(GetType(FrmMainWin99).Assembly.Location) & "/"
 
     ''' <summary>
     ''' Starts the program as a user would, once: the defaults folder setting points at the shipped
@@ -43,7 +43,11 @@ Public Module Ui
         Dim tick As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler tick.Tick, AddressOf OnTick
         tick.Start()
-        GARVANEX_KS_Utilities.Main()
+        ' Main returns when its window closes; the program then starts again for the next test.
+        Do
+            GARVANEX_KS_Utilities.Main()
+            Ready.Reset()
+        Loop
     End Sub
 
     Private Sub OnTick(sender As Object, e As EventArgs)
@@ -86,17 +90,39 @@ Public Module Ui
         End SyncLock
     End Sub
 
+    ''' <summary>
+    ''' Closes the program's windows without saving, so that Main starts it afresh, and waits until
+    ''' its window is up again.
+    ''' </summary>
+    Public Sub Restart()
+        StartProgram()
+        Marshal.Invoke(Sub()
+                           Ready.Reset()
+                           F1Book1.Modified = False
+                           For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                               f.Close()
+                           Next
+                       End Sub)
+        StartProgram()
+    End Sub
+
     ''' <summary>Runs code on the program's UI thread, after Main has started the program.</summary>
     Public Sub Run(act As Action)
-        StartProgram()
         Dim failure As Exception = Nothing
-        Marshal.Invoke(Sub()
-                           Try
-                               act()
-                           Catch ex As Exception
-                               failure = ex
-                           End Try
-                       End Sub)
+        Dim bRan As Boolean = False
+        Do
+            StartProgram()
+            ' A call that arrives while the program is starting again waits for its window.
+            Marshal.Invoke(Sub()
+                               If Not Ready.WaitOne(0) Then Exit Sub
+                               bRan = True
+                               Try
+                                   act()
+                               Catch ex As Exception
+                                   failure = ex
+                               End Try
+                           End Sub)
+        Loop Until bRan
         SyncLock Answers
             Answers.Clear()
         End SyncLock
