@@ -120,9 +120,9 @@ Partial Module GARVANEX_KS_Utilities
 			MAXFEE = F1Book1.CtlText
 			F1Book1.Selection = F1Book1.DefinedName("FEEPERCENT")
 			If IsNumeric(F1Book1.CtlText) Then
-				' The sheet holds the fee percent as a fraction, so 0.15 becomes 15. The registry
-				' branch takes Percent as stored, with no scaling.
-				Percent = F1Book1.CtlText * 100
+				' The sheet holds the fee percent as a fraction, as the registry branch does, and both
+				' hand it on unscaled (0.15 stays 0.15; GetPrefs shows it as 15).
+				Percent = F1Book1.CtlText
 			Else
 				Percent = "0"
 			End If
@@ -133,7 +133,8 @@ Partial Module GARVANEX_KS_Utilities
 			F1Book1.Selection = F1Book1.DefinedName("ATTORNEYNAME")
 			AtrnyName = F1Book1.CtlText
 			F1Book1.Selection = F1Book1.DefinedName("MAINTPERCENT")
-			MAINTPERCENT = F1Book1.CtlText
+			' The sheet holds a fraction (0.2); the registry keeps the whole percent (20), as here.
+			MAINTPERCENT = F1Book1.CtlText * 100
 			F1Book1.Selection = F1Book1.DefinedName("EMAILADDRESS")
 			sEmailaddress = F1Book1.CtlText
 			F1Book1.Selection = F1Book1.DefinedName("APPLYENFORCEMENT")

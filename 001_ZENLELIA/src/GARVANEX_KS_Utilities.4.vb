@@ -95,7 +95,7 @@ Partial Module GARVANEX_KS_Utilities
         frmOptions.PERCENTAGE.Text = Val((CStr(tDef_Percentage * 100)))
         ' A non-numeric or missing maintenance percent falls back to 20.
         If IsNumeric(tDef_MaintPercent) = True Then
-            tDef_MaintPercent = CStr(CInt(tDef_MaintPercent) * 100)
+            tDef_MaintPercent = CStr(CInt(tDef_MaintPercent))
         Else
             tDef_MaintPercent = "20"
         End If

@@ -175,7 +175,7 @@ Friend Class frmOptions
 
         ' A missing or non-numeric maintenance value falls back to 20 percent.
         If IsNumeric(sMaintPercent) Then
-            sMaintPercent = CStr(CInt(sMaintPercent) * 100)
+            sMaintPercent = CStr(CInt(sMaintPercent))
         Else
             sMaintPercent = "20"
         End If
@@ -469,6 +469,8 @@ DollarFee_CheckedChanged_Exit:
         ' gives 2024.
         Me.Text = "Kansas Child Support Calculator 20" + Microsoft.VisualBasic.Right(x, 2)
 
+        ' The stored preferences are filled in first, so the evaluation clearing below stays.
+        GetPrefs()
         ' An evaluation install clears and locks the contact fields, and disables the start-up
         ' options and the previous-year recall.
         If gsInstallType = "EVALUATION" Then
@@ -522,7 +524,6 @@ DollarFee_CheckedChanged_Exit:
         Me.cmbPrintFileInFooter.SelectedIndex = CInt(GetSetting(GARVANEX_Utilities.Get_sVersion, "Preferences", "PrintFilenameinFooter", CStr(0)))
         Me.chkLabelWarning.CheckState = CShort(GetSetting(GARVANEX_Utilities.Get_sVersion, "Preferences", "LabelWarning", CStr(0)))
         Me.chkMaintWarning.CheckState = CShort(GetSetting(GARVANEX_Utilities.Get_sVersion, "Preferences", "MaintRuleWarning", CStr(0)))
-        GetPrefs()
         If gbAUTOSAVE = True Then
             Me.Command1.Text = "AutoSave is ON"
         Else
@@ -736,6 +737,8 @@ PercFee_CheckedChanged_Exit:
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         If MsgBox("The program will close if you continue. Continue?", 36, "Continue?") = MsgBoxResult.Yes Then
+            ' DeleteSetting raises an error for a key never saved; the other keys still go.
+            On Error Resume Next
             DeleteSetting(Get_sVersion(), "Preferences", "Left")
             DeleteSetting(Get_sVersion(), "Preferences", "Top")
             DeleteSetting(Get_sVersion(), "Preferences", "Width")
