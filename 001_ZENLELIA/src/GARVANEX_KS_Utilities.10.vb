@@ -37,8 +37,8 @@ Partial Module GARVANEX_KS_Utilities
         ' numbers but leaves the flag set, so a later call tries the update again.
         On Error GoTo DefFileErr
 
-        sDefFileLoc = GetSetting(sCurVersion, "Preferences", "Def_File_locs", "C:\program files\alvotra\Support\")
-        sSaveDefFile = sDefFileLoc & "Default.ks8"
+        sDefFileLoc = GetSetting(sCurVersion, "Preferences", "Def_file_locs", "C:\program files\alvotra\Support\")
+        sSaveDefFile = sDefFileLoc & "Default.KS8"
         ' For example, major 35 gives Default_old_v35.ks8 in the same folder.
         sSaveVersion = sDefFileLoc & "Default_old_v" & My.Application.Info.Version.Major & ".ks8"
 
@@ -160,7 +160,7 @@ Partial Module GARVANEX_KS_Utilities
                     If Not bChild6DadAmt Then WriteLine(lDefWrFileNum, "CHILD6DAYCAREDADAMT", "0")
 
                 FileClose(lDefWrFileNum)
-
+                GoTo DefFileDone
             End If
         End If
         ' Option Compare Text makes this a text comparison, so it orders majors correctly only
@@ -337,6 +337,7 @@ Partial Module GARVANEX_KS_Utilities
             End If
 
             FileClose(lDefWrFileNum)
+            GoTo DefFileDone
         End If
         ' For majors below 35 only the header is restamped; every other pair is passed through,
         ' re-encoded under the new body key when encrypted.

@@ -27,8 +27,8 @@ Partial Module GARVANEX_KS_Utilities
         On Error GoTo VBErrorHandler
 
         ' The folder must end with a backslash because file names are appended directly.
-        strDefaultsFolder = GetSetting(GARVANEX_Utilities.Get_sVersion(), "Preferences", "Def_File_locs", "C:\program files\alvotra\Support\")
-        strDefaultsFile = strDefaultsFolder & "Default.ks8"
+        strDefaultsFolder = GetSetting(GARVANEX_Utilities.Get_sVersion(), "Preferences", "Def_file_locs", "C:\program files\alvotra\Support\")
+        strDefaultsFile = strDefaultsFolder & "Default.KS8"
         strDefaultsFileBackup = strDefaultsFolder & "Default_old_v33.ks8"
 
         'copy default file to backup defaults file

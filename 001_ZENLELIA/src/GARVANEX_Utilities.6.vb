@@ -75,7 +75,7 @@ Partial Module GARVANEX_Utilities
             LocationStr = f1book1.PrintFooter
             HeaderStr = f1book1.PrintHeader
             ' On Error Resume Next Deleted to ensure error trap on output to file
-            filename = GetSetting(VersionString, "Preferences", "Def_file_locs", "C:\program files\Alvotra\support\") & "default." & defaultext  'Example - C:\program files\Alvotra\support\default.mo8
+            filename = GetSetting(VersionString, "Preferences", "Def_file_locs", "C:\program files\Alvotra\support\") & "Default." & UCase(defaultext)  'Example - C:\program files\Alvotra\support\default.mo8
             curFileNumber = FreeFile()
 
             ' FileClose with no arguments closes every file opened through FileOpen, so any handle
@@ -89,10 +89,10 @@ Partial Module GARVANEX_Utilities
             ' FOOTER and HEADER always come before the field lines. With Major 3, Minor 2,
             ' Revision 7 and CurMaintRel "4", the version value is "3.2.7 - MR4", and the build
             ' number is left out.
-            PrintLine(curFileNumber, "VERSION", My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision & " - MR" & GetBSSetting(Get_sVersion(), "Preferences", "CurMaintRel", "Unknown"))
-            PrintLine(curFileNumber, "STATEDATE", VersionString)
-            PrintLine(curFileNumber, "FOOTER", LocationStr)
-            PrintLine(curFileNumber, "HEADER", HeaderStr)
+            WriteLine(curFileNumber, "VERSION", My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision & " - MR" & GetBSSetting(Get_sVersion(), "Preferences", "CurMaintRel", "Unknown"))
+            WriteLine(curFileNumber, "STATEDATE", VersionString)
+            WriteLine(curFileNumber, "FOOTER", LocationStr)
+            WriteLine(curFileNumber, "HEADER", HeaderStr)
 
             objectcount = f1book1.DefinedNameCount()
             ' Selecting each defined name moves the selection, so selection-change handling is
@@ -116,7 +116,7 @@ Partial Module GARVANEX_Utilities
                     If TempStr = "CSTCASENUM" Then
                         Lookat = ""
                     End If
-                    PrintLine(curFileNumber, TempStr, Lookat)
+                    WriteLine(curFileNumber, TempStr, Lookat)
                     Lookat = ""
                 End If
 

@@ -88,7 +88,7 @@ retryLogin:
 		Dim SendType As String
 		SendType = 0
 		
-		sURL = "https://www.caseportal.example/bs/getcstauth.asp?username=" & szUser
+		sURL = GARVANEX_Utilities.GetCSTServer() & "getcstauth.asp?username=" & szUser
 		
 		' First page hit - authenticates user
 		If GARVANEX_Utilities.GetCSTData(sURL, szUser, Post, azarray, azHeaders, SendType, sUnEncodedPostData) Then
@@ -146,7 +146,7 @@ Openit:
 		
 		SendType = 0
 		sUnEncodedPostData = ""
-		sURL = "https://www.caseportal.example/bs/getcstcasedata.asp?username=" & szUser & "&caseid=" & nCaseID
+		sURL = GARVANEX_Utilities.GetCSTServer() & "getcstcasedata.asp?username=" & szUser & "&caseid=" & nCaseID
 		If GARVANEX_Utilities.GetCSTData(sURL, szUser, Post, azarray, azHeaders, SendType, sUnEncodedPostData) Then
 			If SendType = "1" Then
 				' got the case OK
