@@ -67,7 +67,6 @@ Partial Class FrmMainWin99
         Me.mnuRegister = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelp = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuHelpContents = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuAbout = New System.Windows.Forms.ToolStripMenuItem()
         Me.Toolbar1 = New AxComctlLib.AxToolbar()
         Me.tbNew = New System.Windows.Forms.ToolStripButton()
         Me.tbOpen = New System.Windows.Forms.ToolStripButton()
@@ -717,7 +716,7 @@ Partial Class FrmMainWin99
         '
         'mnuHelp
         '
-        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelpContents, Me.mnuAbout})
+        Me.mnuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelpContents})
         Me.mnuHelp.Name = "mnuHelp"
         Me.mnuHelp.Text = "&Help"
         '
@@ -726,11 +725,6 @@ Partial Class FrmMainWin99
         Me.mnuHelpContents.Name = "mnuHelpContents"
         Me.mnuHelpContents.Text = "&Contents"
         Me.mnuHelpContents.ShortcutKeys = System.Windows.Forms.Keys.F1
-        '
-        'mnuAbout
-        '
-        Me.mnuAbout.Name = "mnuAbout"
-        Me.mnuAbout.Text = "&About..."
         '
         'Toolbar1
         '
@@ -4266,7 +4260,6 @@ Partial Class FrmMainWin99
     Friend WithEvents mnuRegister As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHelpContents As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Toolbar1 As AxComctlLib.AxToolbar
     Friend WithEvents tbNew As System.Windows.Forms.ToolStripButton
     Friend WithEvents tbOpen As System.Windows.Forms.ToolStripButton

@@ -163,7 +163,7 @@ Partial Class FrmMainWin99
         If eventArgs.TabPageIndex <> 1 Then Exit Sub
         For nChild = 1 To 6
             ' validateChildData checks the child whose number is in the tab's Tag.
-            SSTab1.Tag = nChild
+            SSTab1.Tag = CStr(nChild)
             validateChildData("", bIssue, iInvalidChild, iLeftMostFieldError, False)
             If bIssue Then Exit For
         Next
@@ -237,6 +237,13 @@ Partial Class FrmMainWin99
         Exit Sub
 ViewError:
         MsgBox(eventSender.Text & ": " & Err.Number & ": " & Err.Description)
+    End Sub
+
+    ''' <summary>
+    ''' Opens the help file that Main set on HelpProvider1.
+    ''' </summary>
+    Private Sub mnuHelpContents_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles mnuHelpContents.Click, tbHelp.Click
+        Help.ShowHelp(Me, HelpProvider1.HelpNamespace)
     End Sub
 
 End Class

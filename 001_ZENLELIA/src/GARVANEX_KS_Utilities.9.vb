@@ -42,7 +42,7 @@ Partial Module GARVANEX_KS_Utilities
                 If Trim(FrmMainWin99.CHILD1NAME.Text) = "" Then
                     bValidName = False
                 End If
-                If FrmMainWin99.CHILD1BIRTHDATE.Text = "" Then
+                If Trim(FrmMainWin99.CHILD1BIRTHDATE.Text) = "" Then
                     bValidBirthDate = False
                 End If
                 ' A claimed-by index of 3, or no selection (-1), counts as not entered.
@@ -58,7 +58,7 @@ Partial Module GARVANEX_KS_Utilities
                 If Trim(FrmMainWin99.CHILD2NAME.Text) = "" Then
                     bValidName = False
                 End If
-                If FrmMainWin99.CHILD2BIRTHDATE.Text = "" Then
+                If Trim(FrmMainWin99.CHILD2BIRTHDATE.Text) = "" Then
                     bValidBirthDate = False
                 End If
                 If FrmMainWin99.CHILD2CLAIMEDBY.SelectedIndex = 3 Or FrmMainWin99.CHILD2CLAIMEDBY.SelectedIndex = -1 Then
@@ -72,7 +72,7 @@ Partial Module GARVANEX_KS_Utilities
                 If Trim(FrmMainWin99.CHILD3NAME.Text) = "" Then
                     bValidName = False
                 End If
-                If FrmMainWin99.CHILD3BIRTHDATE.Text = "" Then
+                If Trim(FrmMainWin99.CHILD3BIRTHDATE.Text) = "" Then
                     bValidBirthDate = False
                 End If
                 If FrmMainWin99.CHILD3CLAIMEDBY.SelectedIndex = 3 Or FrmMainWin99.CHILD3CLAIMEDBY.SelectedIndex = -1 Then
@@ -86,7 +86,7 @@ Partial Module GARVANEX_KS_Utilities
                 If Trim(FrmMainWin99.CHILD4NAME.Text) = "" Then
                     bValidName = False
                 End If
-                If FrmMainWin99.CHILD4BIRTHDATE.Text = "" Then
+                If Trim(FrmMainWin99.CHILD4BIRTHDATE.Text) = "" Then
                     bValidBirthDate = False
                 End If
                 If FrmMainWin99.CHILD4CLAIMEDBY.SelectedIndex = 3 Or FrmMainWin99.CHILD4CLAIMEDBY.SelectedIndex = -1 Then
@@ -100,7 +100,7 @@ Partial Module GARVANEX_KS_Utilities
                 If Trim(FrmMainWin99.CHILD5NAME.Text) = "" Then
                     bValidName = False
                 End If
-                If FrmMainWin99.CHILD5BIRTHDATE.Text = "" Then
+                If Trim(FrmMainWin99.CHILD5BIRTHDATE.Text) = "" Then
                     bValidBirthDate = False
                 End If
                 If FrmMainWin99.CHILD5CLAIMEDBY.SelectedIndex = 3 Or FrmMainWin99.CHILD5CLAIMEDBY.SelectedIndex = -1 Then
@@ -114,7 +114,7 @@ Partial Module GARVANEX_KS_Utilities
                 If Trim(FrmMainWin99.CHILD6NAME.Text) = "" Then
                     bValidName = False
                 End If
-                If FrmMainWin99.CHILD6BIRTHDATE.Text = "" Then
+                If Trim(FrmMainWin99.CHILD6BIRTHDATE.Text) = "" Then
                     bValidBirthDate = False
                 End If
                 If FrmMainWin99.CHILD6CLAIMEDBY.SelectedIndex = 3 Or FrmMainWin99.CHILD6CLAIMEDBY.SelectedIndex = -1 Then

@@ -4,10 +4,16 @@ Imports System.IO
 ''' Case files: open and save, the recent-file list, the defaults file and autosave.
 ''' </summary>
 Public Class CaseFileTests
+    Implements IDisposable
+
     Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "zenlelia-cases-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Directory.CreateDirectory(Folder)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Folder, True)
     End Sub
 
     ''' <summary>Writes a case file of name/value pairs, with the program's cipher when asked.</summary>
@@ -70,6 +76,7 @@ Public Class CaseFileTests
     <Fact>
     Public Sub AnotherStatesFileIsRefused()
         Dim sFile As String = CaseFile("missouri.MO8", False, "STATEDATE", "MO24", "PETITIONER", "From Missouri")
+        Ui.StartProgram()
         Dim nDialogs As Integer = Ui.Dialogs.Count
         Ui.Run(Sub()
                    SetField("PETITIONER", "Kept")
@@ -85,6 +92,7 @@ Public Class CaseFileTests
     <Fact>
     Public Sub MissingFileIsRefused()
         Dim sFile As String = Path.Combine(Folder, "none.KS8")
+        Ui.StartProgram()
         Dim nDialogs As Integer = Ui.Dialogs.Count
         Ui.Run(Sub()
                    SetField("PETITIONER", "Kept")
@@ -112,7 +120,7 @@ Public Class CaseFileTests
 
     <Fact>
     Public Sub SavedDefaultsStartTheNewCase()
-        Dim sOldFolder As String = GetSetting("KS24", "Preferences", "Def_file_locs", "")
+        Ui.StartProgram()
         SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         Try
             Ui.Run(Sub()
@@ -125,13 +133,13 @@ Public Class CaseFileTests
             Assert.Equal("Roe & Roe, LLC", Ui.Cell("FIRM"))
             Assert.Equal("", GetSetting("KS24", "FILELIST", "Currentfile", "x"))
         Finally
-            SaveSetting("KS24", "Preferences", "Def_file_locs", sOldFolder)
+            SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
         End Try
     End Sub
 
     <Fact>
     Public Sub PreferencesGoIntoTheDefaultsFile()
-        Dim sOldFolder As String = GetSetting("KS24", "Preferences", "Def_file_locs", "")
+        Ui.StartProgram()
         File.Copy(Path.Combine(Ui.AppDir, "Default.KS8"), Path.Combine(Folder, "Default.KS8"))
         SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         Try
@@ -145,7 +153,7 @@ Public Class CaseFileTests
             Assert.Equal("Doe Law Office", Ui.Cell("FIRM"))
             Assert.Equal("", Ui.Cell("PETITIONER"))
         Finally
-            SaveSetting("KS24", "Preferences", "Def_file_locs", sOldFolder)
+            SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
         End Try
     End Sub
 

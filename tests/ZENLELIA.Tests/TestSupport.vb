@@ -55,7 +55,7 @@ Public Module Ui
         Dim dialog = open.FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Busy.Contains(f))
         If dialog IsNot Nothing Then
             Answer1(dialog)
-        ElseIf open.Any(Function(f) f.Name = "frmStartUpForm" AndAlso f.Visible) AndAlso Not open.Any(Function(f) f.Modal) Then
+        ElseIf open.Any(Function(f) f.Name = "frmStartUpForm" AndAlso f.Visible) AndAlso open.Any(Function(f) f.Name = "FrmMainWin99" AndAlso f.Visible AndAlso f.Enabled) AndAlso Not open.Any(Function(f) f.Modal) Then
             Ready.Set()
         End If
     End Sub
