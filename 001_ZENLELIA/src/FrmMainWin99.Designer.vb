@@ -76,7 +76,7 @@ Partial Class FrmMainWin99
         Me.tbPrint = New System.Windows.Forms.ToolStripButton()
         Me.tbSaveAs = New System.Windows.Forms.ToolStripButton()
         Me.tbHelp = New System.Windows.Forms.ToolStripButton()
-        Me.tbSaveDefault = New System.Windows.Forms.ToolStripButton()
+        Me.tbSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.SUPPORTOBLIGATION = New AxComctlLib.AxStatusBar()
         Me.SSTab1 = New System.Windows.Forms.TabControl()
         Me._SSTab1_TabPage0 = New System.Windows.Forms.TabPage()
@@ -728,7 +728,7 @@ Partial Class FrmMainWin99
         '
         'Toolbar1
         '
-        Me.Toolbar1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tbNew, Me.tbOpen, Me.tbSave, Me.tbOptions, Me.tbPageSetup, Me.tbPrint, Me.tbSaveAs, Me.tbHelp, Me.tbSaveDefault})
+        Me.Toolbar1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tbNew, Me.tbOpen, Me.tbOptions, Me.tbPageSetup, Me.tbHelp, Me.tbSave, Me.tbSaveAs, Me.tbSeparator, Me.tbPrint})
         Me.Toolbar1.Location = New System.Drawing.Point(0, 24)
         Me.Toolbar1.Name = "Toolbar1"
         Me.Toolbar1.Size = New System.Drawing.Size(1000, 25)
@@ -782,11 +782,9 @@ Partial Class FrmMainWin99
         Me.tbHelp.Name = "tbHelp"
         Me.tbHelp.Text = "Help"
         '
-        'tbSaveDefault
+        'tbSeparator
         '
-        Me.tbSaveDefault.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
-        Me.tbSaveDefault.Name = "tbSaveDefault"
-        Me.tbSaveDefault.Text = "Save Default"
+        Me.tbSeparator.Name = "tbSeparator"
         '
         'SSTab1
         '
@@ -4269,7 +4267,7 @@ Partial Class FrmMainWin99
     Friend WithEvents tbPrint As System.Windows.Forms.ToolStripButton
     Friend WithEvents tbSaveAs As System.Windows.Forms.ToolStripButton
     Friend WithEvents tbHelp As System.Windows.Forms.ToolStripButton
-    Friend WithEvents tbSaveDefault As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tbSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SUPPORTOBLIGATION As AxComctlLib.AxStatusBar
     Friend WithEvents SSTab1 As System.Windows.Forms.TabControl
     Friend WithEvents _SSTab1_TabPage0 As System.Windows.Forms.TabPage

@@ -37,7 +37,7 @@ Partial Class FrmMainWin99
     ''' <summary>
     ''' Save as default: the current case becomes the defaults file that new cases start from.
     ''' </summary>
-    Private Sub mnuFileSaveDefault_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileSaveDefault.Click, tbSaveDefault.Click
+    Private Sub mnuFileSaveDefault_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileSaveDefault.Click
         saveDefaultfile()
     End Sub
 

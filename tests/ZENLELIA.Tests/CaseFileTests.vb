@@ -121,6 +121,7 @@ Public Class CaseFileTests
     <Fact>
     Public Sub SavedDefaultsStartTheNewCase()
         Ui.StartProgram()
+        Dim sFirm As String = Ui.Cell("FIRM")
         SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         Try
             Ui.Run(Sub()
@@ -134,12 +135,14 @@ Public Class CaseFileTests
             Assert.Equal("", GetSetting("KS24", "FILELIST", "Currentfile", "x"))
         Finally
             SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
+            Ui.Run(Sub() SetField("FIRM", sFirm))
         End Try
     End Sub
 
     <Fact>
     Public Sub PreferencesGoIntoTheDefaultsFile()
         Ui.StartProgram()
+        Dim sFirm As String = Ui.Cell("FIRM")
         File.Copy(Path.Combine(Ui.AppDir, "Default.KS8"), Path.Combine(Folder, "Default.KS8"))
         SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         Try
@@ -154,6 +157,7 @@ Public Class CaseFileTests
             Assert.Equal("", Ui.Cell("PETITIONER"))
         Finally
             SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
+            Ui.Run(Sub() SetField("FIRM", sFirm))
         End Try
     End Sub
 

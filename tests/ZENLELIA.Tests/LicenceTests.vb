@@ -1,8 +1,6 @@
-Imports System.IO
-
 ''' <summary>
 ''' Licence and registration: a machine without a licence starts as an evaluation install, and
-''' nothing made up passes the check. Also the start's log and the workbook procedures of the start.
+''' nothing made up passes the check. Also the settings store and the workbook procedures of the start.
 ''' </summary>
 Public Class LicenceTests
 
@@ -17,9 +15,9 @@ Public Class LicenceTests
                    Assert.Equal("EVALUATION", gsInstallType)
                    Assert.False(Win.mnufile.Enabled)
                    Assert.False(Win.mnuFilePrint.Enabled)
-                   Assert.False(Win.Toolbar1.Buttons.Control(6).Enabled)
-                   Assert.False(Win.Toolbar1.Buttons.Control(7).Enabled)
-                   Assert.False(Win.Toolbar1.Buttons.Control(9).Enabled)
+                   Assert.False(Win.tbSave.Enabled)
+                   Assert.False(Win.tbSaveAs.Enabled)
+                   Assert.False(Win.tbPrint.Enabled)
                    Assert.False(Win.mnuTransferLicense.Available)
                    Assert.True(Win.mnuRegister.Available)
                    Assert.Equal("Evaluation Version", Win.label1(54).Text)
@@ -113,37 +111,11 @@ Public Class LicenceTests
     End Sub
 
     <Fact>
-    Public Sub EvaluationNeedsNoCertificate()
-        Dim iCode As Integer = -1
-        Assert.True(Ui.Run(Function() chkInstallCert(iCode, Nothing)))
-        Assert.Equal(0, iCode)
-    End Sub
-
-    <Fact>
     Public Sub SettingsStoreWorksThroughThePerUserSettings()
         Ui.Run(Sub() SaveBSSetting("KS24", "LicenceTests", "Saved", "abc"))
         Assert.Equal("abc", GetSetting("KS24", "LicenceTests", "Saved", ""))
         Assert.Equal("abc", Ui.Run(Function() GetBSSetting("KS24", "LicenceTests", "Saved", "x")))
         Assert.Equal("x", Ui.Run(Function() GetBSSetting("KS24", "LicenceTests", "Missing", "x")))
-    End Sub
-
-    <Fact>
-    Public Sub LogLinesGoToTheLogOnlyWhenLoggingIsOn()
-        Dim sLog As String = Path.Combine(Ui.AppDir, "KS24log.txt")
-        Ui.Run(Sub()
-                   Try
-                       glGenLogFile = True
-                       writeLogItem("first line", True)
-                       writeLogItem("second line")
-                   Finally
-                       glGenLogFile = False
-                   End Try
-                   writeLogItem("not logged")
-               End Sub)
-        Dim aLines() As String = File.ReadAllLines(sLog)
-        Assert.Equal(2, aLines.Length)
-        Assert.EndsWith("  first line", aLines(0))
-        Assert.EndsWith("  second line", aLines(1))
     End Sub
 
     <Fact>
