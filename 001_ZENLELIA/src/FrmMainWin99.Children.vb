@@ -162,12 +162,12 @@ Partial Class FrmMainWin99
     Private Sub ChildDateToBook(ByVal oPicker As DateTimePicker, ByVal nChild As Short)
         Dim sDate As String = ""
         If Not (oPicker.Format = DateTimePickerFormat.Custom And Trim(oPicker.CustomFormat) = "") Then sDate = oPicker.Value.ToShortDateString()
-        PutInBook(oPicker.Name, sDate)
+        ResetFieldInF1Book(oPicker.Name, sDate)
         RefreshChildLabels(nChild)
     End Sub
 
     Private Sub ChildChoiceToBook(ByVal oChoice As ComboBox, ByVal nChild As Short)
-        PutInBook(oChoice.Name, ComboCode(oChoice))
+        ResetFieldInF1Book(oChoice.Name, ComboCode(oChoice))
         RefreshChildLabels(nChild)
     End Sub
 
@@ -177,7 +177,7 @@ Partial Class FrmMainWin99
     Private Sub ChildDayCareToBook(ByVal oAmount As AxSftMaskLib70.AxSftMask, ByVal nChild As Short)
         Dim sAmount As String = oAmount.Text
         If Not IsNumeric(sAmount) Then sAmount = "0"
-        PutInBook(oAmount.Name, sAmount)
+        ResetFieldInF1Book(oAmount.Name, sAmount)
         RefreshChildLabels(nChild)
     End Sub
 
@@ -237,7 +237,7 @@ Partial Class FrmMainWin99
         Dim nMode As Integer = PTUSERMODE.SelectedIndex
         Dim bTimeAdjusted As Boolean
         If nMode < 0 Then Exit Sub
-        If PutInBook(PTUSERMODE.Name, CStr(nMode)) And nMode = 0 Then TurnOffPTSuggestion()
+        If ResetFieldInF1Book(PTUSERMODE.Name, CStr(nMode)) And nMode = 0 Then TurnOffPTSuggestion()
         If nMode = 0 Then
             chkUSEPARENTINGTIME.CheckState = CheckState.Unchecked
         Else

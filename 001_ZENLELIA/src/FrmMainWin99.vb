@@ -7,18 +7,6 @@
 Partial Class FrmMainWin99
 
     ''' <summary>
-    ''' Writes sValue into the cell of the defined name sName unless the cell already holds it, so a
-    ''' refresh that sets a control to the cell's own value does not mark the workbook modified.
-    ''' Returns whether it wrote.
-    ''' </summary>
-    Private Function PutInBook(ByVal sName As String, ByVal sValue As String) As Boolean
-        Dim vCell As Object = GetSpecificField(sName)
-        If Not IsDBNull(vCell) AndAlso CStr(vCell) = sValue Then Return False
-        Call ResetFieldInF1Book(sName, sValue, False)
-        Return True
-    End Function
-
-    ''' <summary>
     ''' The workbook code of a combo box's choice, the reverse of ReFresh1FieldFromF1Book: the two
     ''' letters of a state, Y/N, an index number, a letter by position, custodian "2" for none (as
     ''' the child removal writes it), or the first letter of the item.
@@ -81,7 +69,7 @@ Partial Class FrmMainWin99
         Dim oField As Control = eventSender
         Dim sValue As String = oField.Text
         If TypeOf oField Is ComboBox Then sValue = ComboCode(oField)
-        If PutInBook(oField.Name, sValue) Then RefreshAllfieldsFromF1Book()
+        If ResetFieldInF1Book(oField.Name, sValue) Then RefreshAllfieldsFromF1Book()
         If oField Is MAINTTHISCASE Then
             If ShowMaintenanceWarning() Then
                 MsgBox("The maintenance in this case has changed, and with it the suggested adjusted gross income (AGI)." & vbCr & "Please review the AGI amounts on the Income tab.", MsgBoxStyle.Information, "Maintenance changed")
@@ -131,7 +119,7 @@ Partial Class FrmMainWin99
     ''' </summary>
     Private Sub MAINTRULE_SelectionChangeCommitted(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MAINTRULE.SelectionChangeCommitted, OTHMAINTRULEMOM.SelectionChangeCommitted, OTHMAINTRULEDAD.SelectionChangeCommitted
         Dim oRule As ComboBox = eventSender
-        PutInBook(oRule.Name, ComboCode(oRule))
+        ResetFieldInF1Book(oRule.Name, ComboCode(oRule))
         If oRule Is MAINTRULE Then
             MAINTRATEDAD.Enabled = True
             MAINTRATEMOM.Enabled = True
@@ -145,7 +133,7 @@ Partial Class FrmMainWin99
     ''' </summary>
     Private Sub EQUALTIME_SelectionChangeCommitted(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles EQUALTIME.SelectionChangeCommitted, EQUALTIMEMK.SelectionChangeCommitted, EQUALTIMEDK.SelectionChangeCommitted, EQUALEXPENSE.SelectionChangeCommitted, EQUALEXPENSEMK.SelectionChangeCommitted, EQUALEXPENSEDK.SelectionChangeCommitted
         Dim oChoice As ComboBox = eventSender
-        PutInBook(oChoice.Name, ComboCode(oChoice))
+        ResetFieldInF1Book(oChoice.Name, ComboCode(oChoice))
         SetAO261Visibility()
         SetParentingTimeSuggestion()
     End Sub

@@ -165,9 +165,9 @@ Partial Module GARVANEX_Utilities
     ''' workbook modified; an unknown name is logged. bRefreshWindow: the write comes from a dialog
     ''' over the main window (frmParentPercent, frmExtParentPercent), so the window's fields and
     ''' labels are refreshed from the workbook; False or omitted when the caller is the window's
-    ''' own field or a batch of writes that the caller refreshes once.
+    ''' own field or a batch of writes that the caller refreshes once. Returns whether it wrote.
     ''' </summary>
-    Public Sub ResetFieldInF1Book(ByRef sFieldName As String, ByRef sValue As String, Optional ByVal bRefreshWindow As Boolean = False)
+    Public Function ResetFieldInF1Book(ByRef sFieldName As String, ByRef sValue As String, Optional ByVal bRefreshWindow As Boolean = False) As Boolean
         Dim bLocked As Boolean
         Dim bHidden As Boolean
         On Error GoTo NoField
@@ -175,14 +175,17 @@ Partial Module GARVANEX_Utilities
         F1Book1.GetProtection(bLocked, bHidden)
         If bLocked Then
             sValue = F1Book1.Entry
-            Exit Sub
+            Exit Function
         End If
-        If F1Book1.Entry <> sValue Then F1Book1.Entry = sValue
+        If F1Book1.Entry <> sValue Then
+            F1Book1.Entry = sValue
+            ResetFieldInF1Book = True
+        End If
         If bRefreshWindow Then RefreshAllfieldsFromF1Book()
-        Exit Sub
+        Exit Function
 NoField:
         writeLogItem("ResetFieldInF1Book " & sFieldName & ": " & Err.Number & " - " & Err.Description, False)
-    End Sub
+    End Function
 
     ''' <summary>
     ''' For each collected name (from index 1), finds the window's control of that name, through
