@@ -78,6 +78,7 @@ Public Class CaseFileTests
         Dim sFile As String = CaseFile("missouri.MO8", False, "STATEDATE", "MO24", "PETITIONER", "From Missouri")
         Ui.StartProgram()
         Dim nDialogs As Integer = Ui.Dialogs.Count
+        Ui.Answer("KS-2024 - Open file", DialogResult.OK)
         Ui.Run(Sub()
                    SetField("PETITIONER", "Kept")
                    SaveSetting("KS24", "FILELIST", "Currentfile", "")
@@ -94,6 +95,7 @@ Public Class CaseFileTests
         Dim sFile As String = Path.Combine(Folder, "none.KS8")
         Ui.StartProgram()
         Dim nDialogs As Integer = Ui.Dialogs.Count
+        Ui.Answer("KS-2024 - Open file", DialogResult.OK)
         Ui.Run(Sub()
                    SetField("PETITIONER", "Kept")
                    openfile(sFile, 1)
@@ -166,7 +168,7 @@ Public Class CaseFileTests
         Dim sFile As String = Path.Combine(Folder, "auto.KS8")
         Dim nDialogs As Integer
         Ui.StartProgram()
-        Ui.Answer(DialogResult.Yes)
+        Ui.Answer("AutoSave Notification", DialogResult.Yes)
         Ui.Run(Sub()
                    SaveSetting("KS24", "Preferences", "AutoSaveNotify", "1")
                    nDialogs = Ui.Dialogs.Count
@@ -188,7 +190,7 @@ Public Class CaseFileTests
     <Fact>
     Public Sub AutosaveDialogStoresAndAppliesTheSettings()
         Ui.StartProgram()
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("AutoSave", Sub(f)
                         Dim oForm As frmAutosave = CType(f, frmAutosave)
                         oForm.chkAutoSave.Checked = True
                         oForm.nudInterval.Value = 5

@@ -75,7 +75,7 @@ Public Class ChildrenTests
     Public Sub ChildWithANameAndNoBirthdateIsFlagged()
         Ui.Restart()
         Dim aWarning() As String = Nothing
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Input Error", Sub(f)
                         With DirectCast(f, frmChildWarning)
                             aWarning = {._lblNameOK_1.Text, ._lblBirthdate_1.Text, ._lblClaimedBy_1.Text, ._lblResidesWith_1.Text, ._lblNameOK_2.Text}
                             .Command1.PerformClick()
@@ -97,7 +97,7 @@ Public Class ChildrenTests
     End Sub
 
     ''' <summary>Writes a schedule as the ParentingTime program saves it, and imports it through the window.</summary>
-    Private Function ImportSchedule(sScheduleType As String) As String()
+    Private Function ImportSchedule(sScheduleType As String, Optional sMessage As String = Nothing) As String()
         Dim sFile As String = Path.Combine(Folder, "schedule.PT8")
         Dim n As Integer = FreeFile()
         FileOpen(n, sFile, OpenMode.Output)
@@ -107,11 +107,11 @@ Public Class ChildrenTests
         FileClose(n)
         Ui.StartProgram()
         ' The user types the file name into the open dialog and presses Open.
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Open", Sub(f)
                         f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = sFile
                         f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
                     End Sub)
-        Ui.Answer(DialogResult.OK)
+        If sMessage IsNot Nothing Then Ui.Answer(sMessage, DialogResult.OK)
         Ui.Run(Sub() Raise(Win.cmdImportFromPT, "OnClick"))
         Return {Ui.Cell("MOMPARENTIME"), Ui.Cell("DADPARENTIME"), Ui.Cell("PTUSERMODE")}
     End Function
@@ -129,7 +129,7 @@ Public Class ChildrenTests
     Public Sub DailyScheduleIsRefused()
         Dim aBefore() As String = {Ui.Cell("MOMPARENTIME"), Ui.Cell("DADPARENTIME"), Ui.Cell("PTUSERMODE")}
         Dim nDialogs As Integer = Ui.Dialogs.Count
-        Assert.Equal(aBefore, ImportSchedule("2"))
+        Assert.Equal(aBefore, ImportSchedule("2", "Import NOT performed"))
         Assert.Contains("Import NOT performed", Ui.Dialogs.Skip(nDialogs))
     End Sub
 
@@ -146,19 +146,19 @@ Public Class ChildrenTests
         Dim aShown As New List(Of Double)
         Dim aCells As New List(Of String)
         Ui.StartProgram()
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Parenting Time Percentage", Sub(f)
                         For Each sName As String In aNames
                             f.Controls.Find(sName, True)(0).Text = "20"
                         Next
                         DirectCast(f, frmParentPercent).cmdOK.PerformClick()
                     End Sub)
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Parenting Time Percentage", Sub(f)
                         For Each sName As String In aNames
                             aShown.Add(Val(f.Controls.Find(sName, True)(0).Text))
                         Next
                         DirectCast(f, frmParentPercent).cmdOK.PerformClick()
                     End Sub)
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Parenting Time Percentage", Sub(f)
                         For Each sName As String In aNames
                             aShown.Add(Val(f.Controls.Find(sName, True)(0).Text))
                         Next

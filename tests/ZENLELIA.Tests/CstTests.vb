@@ -57,13 +57,13 @@ Public Class CstTests
         Dim nRows As Integer = -1
         Dim sLastCalculated As String = ""
         Dim nDialogs As Integer = Ui.Dialogs.Count
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Alvotra Online", Sub(f)
                         Dim s = DirectCast(f, frmCSTSettings)
                         s.txtLogin.Text = "jdoe"
                         s.txtPass.Text = "s3cret"
                         s.cmdOK.PerformClick()
                     End Sub)
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Open From Alvotra Online", Sub(f)
                         Dim lst = DirectCast(f, frmCSTCaseList)
                         nRows = lst.fpSpread1.MaxRows
                         lst.fpSpread1.Row = 1
@@ -74,7 +74,7 @@ Public Class CstTests
                         lst.fpSpread1.CurrentCell = lst.fpSpread1.Rows(0).Cells(0)
                         lst.Command2.PerformClick()
                     End Sub)
-        Ui.Answer(DialogResult.OK)
+        Ui.Answer("Open Case From Alvotra Online", DialogResult.OK)
         Ui.Run(Sub()
                    ResetFieldInF1Book("MOMOTHCS", "0", False)
                    ResetFieldInF1Book("CSTCASENUM", "", False)
@@ -95,14 +95,14 @@ Public Class CstTests
     Public Sub WrongPasswordIsRefusedAfterOneMoreTry()
         SignIn("jdoe", "wrong")
         Dim nDialogs As Integer = Ui.Dialogs.Count
-        Ui.Answer(DialogResult.OK)
-        Ui.OnDialog(Sub(f)
+        Ui.Answer("Invalid", DialogResult.OK)
+        Ui.OnDialog("Alvotra Online", Sub(f)
                         Dim s = DirectCast(f, frmCSTSettings)
                         s.txtLogin.Text = "jdoe"
                         s.txtPass.Text = "wrong again"
                         s.cmdOK.PerformClick()
                     End Sub)
-        Ui.Answer(DialogResult.OK)
+        Ui.Answer("Invalid", DialogResult.OK)
         Ui.Run(Sub() OpenFromAlvotraOnline())
         Dim aSeen = Ui.Dialogs.Skip(nDialogs).ToArray()
         Assert.Equal({"Invalid", "Alvotra Online", "Invalid"}, aSeen)
@@ -113,7 +113,7 @@ Public Class CstTests
     Public Sub CaseOfAnotherProgramIsRefused()
         Dim bOpened As Boolean = True
         Dim nDialogs As Integer = Ui.Dialogs.Count
-        Ui.Answer(DialogResult.OK)
+        Ui.Answer("Error", DialogResult.OK)
         Ui.Run(Sub()
                    ResetFieldInF1Book("MOMOTHCS", "0", False)
                    Dim lst As New frmCSTCaseList

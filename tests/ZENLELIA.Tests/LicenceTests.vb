@@ -31,14 +31,16 @@ Public Class LicenceTests
     <Fact>
     Public Sub RegistrationWithMadeUpCodesIsRefused()
         Ui.StartProgram()
-        Ui.OnDialog(Sub(f) DirectCast(f, frmTIMEBASED).cmdRegister.PerformClick())
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Unregistered License", Sub(f) DirectCast(f, frmTIMEBASED).cmdRegister.PerformClick())
+        Ui.OnDialog("Register", Sub(f)
                         With DirectCast(f, frmRegCodeEntry)
                             .txtOrderNumber.Text = "A1234567"
                             .txtKeyCode.Text = "ABCD-EFGH"
                             .cmdOK.PerformClick()
                         End With
                     End Sub)
+        Ui.Answer("KS-2024 - Registration refused", DialogResult.OK)
+        Ui.OnDialog("Unregistered License", Sub(f) DirectCast(f, frmTIMEBASED).cmdContinue.PerformClick())
         Ui.Run(Sub() Call (New frmTIMEBASED).ShowDialog())
         Assert.Equal("EVALUATION", Ui.Run(Function() gsInstallType))
         Assert.False(Ui.Run(Function() gbCloseTheAPP))
@@ -49,7 +51,7 @@ Public Class LicenceTests
     <Fact>
     Public Sub QuittingFromTheLicenceFormSetsCloseTheApp()
         Ui.StartProgram()
-        Ui.OnDialog(Sub(f) DirectCast(f, frmTIMEBASED).cmdQuit.PerformClick())
+        Ui.OnDialog("Unregistered License", Sub(f) DirectCast(f, frmTIMEBASED).cmdQuit.PerformClick())
         Try
             Assert.True(Ui.Run(Function()
                                    gbCloseTheAPP = False

@@ -50,7 +50,7 @@ Public Class OptionsPrintTests
         SaveSetting("KS24", "Preferences", "firm", "Smith & Jones LLP")
         ' Save: the fee, the party labels (a label of the mother's own, DCF or "Other") and the
         ' maintenance percent; the question about the defaults file is answered No.
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Kansas Child Support Calculator 2024", Sub(f)
                         Dim o As frmOptions = DirectCast(f, frmOptions)
                         If sFee = "Dollar" Then
                             o.DollarFee.Checked = True
@@ -71,14 +71,14 @@ Public Class OptionsPrintTests
                         o.MAINTPERCENT.Text = sMaintPercent
                         o.MnuSaveExit_Click(o.MnuSaveExit, EventArgs.Empty)
                     End Sub)
-        Ui.Answer(DialogResult.No)
+        Ui.Answer("Update Default File?", DialogResult.No)
         ShowFromMain(Sub(m) m.mnuOptions_Click(m.mnuOptions, EventArgs.Empty))
 
         ' Load again: the dialog shows what was saved.
         Dim bDollar, bPercent As Boolean
         Dim sShownAmount As String = "", sShownMax As String = "", sShownMother As String = "", sShownFather As String = "", sShownMaint As String = ""
         Dim nShownFather As Integer
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Kansas Child Support Calculator 2024", Sub(f)
                         Dim o As frmOptions = DirectCast(f, frmOptions)
                         bDollar = o.DollarFee.Checked
                         bPercent = o.PercFee.Checked
@@ -113,7 +113,7 @@ Public Class OptionsPrintTests
         Ui.StartProgram()
         Dim nDialogs As Integer = Ui.Dialogs.Count
         Dim bFocusKept As Boolean
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Kansas Child Support Calculator 2024", Sub(f)
                         Dim o As frmOptions = DirectCast(f, frmOptions)
                         o.DollarFee.Checked = True
                         o.ActiveControl = o.DOLLARAMOUNT
@@ -123,6 +123,7 @@ Public Class OptionsPrintTests
                         bFocusKept = o.ActiveControl Is o.DOLLARAMOUNT
                         o.mnuExit_Click(o.mnuExit, EventArgs.Empty)
                     End Sub)
+        Ui.Answer("Invalid entry", DialogResult.OK)
         ShowFromMain(Sub(m) m.mnuOptions_Click(m.mnuOptions, EventArgs.Empty))
         Assert.Contains("Invalid entry", Ui.Dialogs.Skip(nDialogs))
         Assert.True(bFocusKept)
@@ -134,7 +135,7 @@ Public Class OptionsPrintTests
         Dim nDialogs As Integer = Ui.Dialogs.Count
         Dim sTopAfterRefusal As String = ""
         Dim bOpenAfterRefusal As Boolean
-        Ui.OnDialog(Sub(f)
+        Ui.OnDialog("Header-Footer Setup", Sub(f)
                         Dim p As frmPageSetup = DirectCast(f, frmPageSetup)
                         p.gtnTopMargin.Text = "1.7"
                         p.gtnBottomMargin.Text = "0.5"
@@ -147,7 +148,7 @@ Public Class OptionsPrintTests
                         p.gtnTopMargin.Text = "1.2"
                         p.bOK.PerformClick()
                     End Sub)
-        Ui.Answer(DialogResult.OK)
+        Ui.Answer("Top Margin", DialogResult.OK)
         ShowFromMain(Sub(m) m.mnuFilePageSetup_Click(m.mnuFilePageSetup, EventArgs.Empty))
         Dim sHeader As String = Ui.Cell("HEADERTEXT")
         Ui.Run(Sub() SetValInDefName("HEADERTEXT", ""))

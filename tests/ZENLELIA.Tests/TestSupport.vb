@@ -5,14 +5,17 @@ Imports System.Threading
 ''' <summary>
 ''' Runs the program's own Main once, on one UI thread that every test shares (the VB default form
 ''' instances such as FrmMainWin99 belong to the thread that made them), and answers the modal
-''' dialogs that appear while a test runs.
+''' dialogs that appear while a test runs: each with the answer queued for its title. A dialog that
+''' no answer is queued for fails the test that was running (the start's own dialogs are closed).
 ''' </summary>
 Public Module Ui
     Private UiThread As Thread
     Private Marshal As Control
     Private ReadOnly Ready As New ManualResetEvent(False)
-    Private ReadOnly Answers As New Queue(Of Action(Of Form))
+    Private ReadOnly Answers As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
     Private ReadOnly Busy As New HashSet(Of Form)
+    Private bInTest As Boolean
+    Private sUnexpected As String
 
     ''' <summary>The titles of the dialogs answered so far, oldest first.</summary>
     Public ReadOnly Dialogs As New List(Of String)
@@ -52,7 +55,8 @@ Public Module Ui
 
     Private Sub OnTick(sender As Object, e As EventArgs)
         Dim open = Application.OpenForms.Cast(Of Form)().ToList()
-        Dim dialog = open.FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Busy.Contains(f))
+        ' The newest dialog is the innermost: the ones under it close only after it does.
+        Dim dialog = open.LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Busy.Contains(f))
         If dialog IsNot Nothing Then
             Answer1(dialog)
         ElseIf open.Any(Function(f) f.Name = "frmStartUpForm" AndAlso f.Visible) AndAlso open.Any(Function(f) f.Name = "FrmMainWin99" AndAlso f.Visible AndAlso f.Enabled) AndAlso Not open.Any(Function(f) f.Modal) Then
@@ -64,7 +68,12 @@ Public Module Ui
         Dim act As Action(Of Form) = Nothing
         SyncLock Answers
             Dialogs.Add(dialog.Text)
-            If Answers.Count > 0 Then act = Answers.Dequeue()
+            If Answers.Count > 0 AndAlso Answers.Peek().Key = dialog.Text Then
+                act = Answers.Dequeue().Value
+            ElseIf bInTest AndAlso sUnexpected Is Nothing Then
+                Dim oText = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                sUnexpected = "Unexpected dialog """ & dialog.Text & """: " & If(oText Is Nothing, dialog.Name, CStr(oText.GetValue(dialog)))
+            End If
         End SyncLock
         If act Is Nothing Then act = Sub(f) f.Close()
         Busy.Add(dialog)
@@ -78,15 +87,15 @@ Public Module Ui
                             End Sub)
     End Sub
 
-    ''' <summary>Answers the next message box or dialog with this result.</summary>
-    Public Sub Answer(result As DialogResult)
-        OnDialog(Sub(f) f.DialogResult = result)
+    ''' <summary>Answers the next message box or dialog, which must have this title, with this result.</summary>
+    Public Sub Answer(sTitle As String, result As DialogResult)
+        OnDialog(sTitle, Sub(f) f.DialogResult = result)
     End Sub
 
-    ''' <summary>Answers the next dialog by acting on its form (dialogs not queued are closed).</summary>
-    Public Sub OnDialog(act As Action(Of Form))
+    ''' <summary>Answers the next dialog, which must have this title, by acting on its form.</summary>
+    Public Sub OnDialog(sTitle As String, act As Action(Of Form))
         SyncLock Answers
-            Answers.Enqueue(act)
+            Answers.Enqueue(New KeyValuePair(Of String, Action(Of Form))(sTitle, act))
         End SyncLock
     End Sub
 
@@ -116,16 +125,23 @@ Public Module Ui
             Marshal.Invoke(Sub()
                                If Not Ready.WaitOne(0) Then Exit Sub
                                bRan = True
+                               bInTest = True
                                Try
                                    act()
                                Catch ex As Exception
                                    failure = ex
+                               Finally
+                                   bInTest = False
                                End Try
                            End Sub)
         Loop Until bRan
+        Dim sDialog As String
         SyncLock Answers
             Answers.Clear()
+            sDialog = sUnexpected
+            sUnexpected = Nothing
         End SyncLock
+        If sDialog IsNot Nothing Then Throw New Exception(sDialog)
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
     End Sub
 
