@@ -51,6 +51,22 @@ Public Class WindowTests
         Assert.Equal({sCell, sTyped}, aSeen)
     End Sub
 
+    ''' <summary>The mother's side shows the father's tax adjustment negated, and keeps it when the field is left.</summary>
+    <Fact>
+    Public Sub OpposingEntryKeepsTheNegatedValueAfterLeaving()
+        Assert.Equal("-240", Ui.Run(Function()
+                                        Dim sOld As String = Win.TAXADJUST.Text
+                                        Try
+                                            Win.TAXADJUST.Text = "240"
+                                            LeaveField(Win.TAXADJUST)
+                                            Return Win.MOMTAXADJUST.Text
+                                        Finally
+                                            Win.TAXADJUST.Text = sOld
+                                            LeaveField(Win.TAXADJUST)
+                                        End Try
+                                    End Function))
+    End Sub
+
     ''' <summary>The formats ReFreshLabels gives the window's labels: "#,###,##0", "PERCENT", "#0.0".</summary>
     <Theory>
     <InlineData("MOMTOTINC", "MOMTOTINC", "12345.6", "12,346")>
