@@ -117,7 +117,7 @@ L0:
 		End If
 		
 		
-		' Only a stored "0" skips the prompt, and then nothing is saved here.
+		' Only a stored "0" skips the prompt, and then the file is saved under its current name.
 		If GetSetting(sVersion, "Preferences", "AutoSaveNotify", 1) <> "0" Then
 			
 			
@@ -127,6 +127,8 @@ L0:
 				Case MsgBoxResult.No
 					GARVANEX_KS_Utilities.SaveCurrentFile(False)
 			End Select
+		Else
+			GARVANEX_KS_Utilities.SaveCurrentFile(True)
 		End If
 		
 		' Runs after every choice, including cancel, so the prompt waits a full interval before

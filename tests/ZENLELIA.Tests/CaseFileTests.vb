@@ -188,6 +188,19 @@ Public Class CaseFileTests
     End Sub
 
     <Fact>
+    Public Sub AutosaveSetNotToAskSavesTheCurrentFile()
+        Dim sFile As String = Path.Combine(Folder, "quiet.KS8")
+        Ui.Run(Sub()
+                   SaveSetting("KS24", "Preferences", "AutoSaveNotify", "0")
+                   glAUTOSAVEINTERVAL = 10
+                   gdLASTAUTOSAVETIME = Now.AddMinutes(-11)
+                   SaveSetting("KS24", "FILELIST", "Currentfile", sFile)
+                   DoAutoSave("KS24")
+               End Sub)
+        Assert.True(File.Exists(sFile))
+    End Sub
+
+    <Fact>
     Public Sub AutosaveDialogStoresAndAppliesTheSettings()
         Ui.StartProgram()
         Ui.OnDialog("AutoSave", Sub(f)
