@@ -352,6 +352,7 @@ RollBack:
     Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
 
         frmAutosave.ShowDialog()
+        Command1.Text = If(gbAUTOSAVE, "AutoSave is ON", "AutoSave is OFF")
 
     End Sub
 
