@@ -45,9 +45,8 @@ Public Class CstTests
         SaveSetting("KS24", "Preferences", "CSTPWD", sPass)
     End Sub
 
-    ' The menu is off on an evaluation install; the program's own SetCSTLinkStatus turns it on.
+    ' The menu is on in an evaluation install too.
     Private Shared Sub OpenFromAlvotraOnline()
-        SetCSTLinkStatus(1)
         Win().mnuCST.PerformClick()
     End Sub
 
