@@ -9,11 +9,16 @@ runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/
 out=$(mktemp -d)
 # A fresh home keeps the per-user settings of earlier runs out of the tests.
 export LANG=en_US.UTF-8 HOME="$out/home" MONO_IOMAP=all ZENLELIA_PRINTER_FILE="$out/printer.txt"
-mkdir -p "$HOME"
-# The screen is large enough for every form at the size that the DejaVu fonts give it.
+# The screen is large enough for every form at the size that the DejaVu fonts give it. Mono itself
+# now and then crashes (libgdiplus) or hangs (unloading the tests) in a run; a run that wrote no
+# results is tried once more. Failed tests are not tried again.
 for dll in tests/ZENLELIA.Tests/bin/Debug/net48/ZENLELIA.Tests.dll tests/Alnonix.Tests/bin/Debug/net48/Alnonix.Tests.dll; do
   name=$(basename "$dll" .dll)
-  timeout 1200 xvfb-run -a -s "-screen 0 1920x1200x24" mono "$runner" "$dll" -noshadow -parallel none -xml "$out/$name.xml" || echo "$name: the runner ended with an error"
+  for try in 1 2; do
+    rm -rf "$HOME" && mkdir -p "$HOME"
+    xvfb-run -a -s "-screen 0 1920x1200x24" timeout 300 mono "$runner" "$dll" -noshadow -parallel none -xml "$out/$name.xml" || echo "$name: the runner ended with an error"
+    [ -s "$out/$name.xml" ] && break
+  done
 done
 python3 - "$out" <<'PY'
 import glob, sys, xml.etree.ElementTree as ET

@@ -15,6 +15,7 @@ Public Module Ui
     Private ReadOnly Answers As New Queue(Of KeyValuePair(Of String, Action(Of Form)))
     Private ReadOnly Busy As New HashSet(Of Form)
     Private bInTest As Boolean
+    Private bStopping As Boolean
     Private sUnexpected As String
 
     ''' <summary>The titles of the dialogs answered so far, oldest first.</summary>
@@ -34,6 +35,7 @@ Public Module Ui
                 SaveSetting("KS24", "Preferences", "ShowSplash", "False")
                 UiThread = New Thread(AddressOf RunMain) With {.IsBackground = True}
                 UiThread.SetApartmentState(ApartmentState.STA)
+                AddHandler AppDomain.CurrentDomain.DomainUnload, AddressOf StopProgram
                 UiThread.Start()
             End If
         End SyncLock
@@ -50,7 +52,31 @@ Public Module Ui
         Do
             GARVANEX_KS_Utilities.Main()
             Ready.Reset()
-        Loop
+        Loop Until bStopping
+        tick.Dispose()
+        Marshal.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the program and ends its thread before the runner unloads the tests: Mono can wait
+    ''' for ever, or crash, when it unloads a domain whose UI thread still runs. The settings that
+    ''' closing writes arm the registry's flush timers; their scheduler thread is given time to
+    ''' settle, as Mono aborting it while it sorts its timers ends the run.
+    ''' </summary>
+    Private Sub StopProgram(sender As Object, e As EventArgs)
+        bStopping = True
+        Marshal.Invoke(New MethodInvoker(AddressOf CloseProgram))
+        UiThread.Join(30000)
+        Thread.Sleep(500)
+    End Sub
+
+    ''' <summary>Closes the program's windows without saving; Main then returns.</summary>
+    Private Sub CloseProgram()
+        Ready.Reset()
+        F1Book1.Modified = False
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Close()
+        Next
     End Sub
 
     Private Sub OnTick(sender As Object, e As EventArgs)
@@ -105,13 +131,7 @@ Public Module Ui
     ''' </summary>
     Public Sub Restart()
         StartProgram()
-        Marshal.Invoke(Sub()
-                           Ready.Reset()
-                           F1Book1.Modified = False
-                           For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                               f.Close()
-                           Next
-                       End Sub)
+        Marshal.Invoke(New MethodInvoker(AddressOf CloseProgram))
         StartProgram()
     End Sub
 
