@@ -182,12 +182,12 @@ Partial Module GARVANEX_KS_Utilities
     End Sub
 
     ''' <summary>
-    ''' Slot 6 is last, so nothing moves. Unlike the other slots, the spreadsheet is updated from
-    ''' slot 6 before ClearChildField runs.
+    ''' Slot 6 is last, so nothing moves; as for the other slots, it is cleared and then the
+    ''' spreadsheet is updated from it.
     ''' </summary>
     Public Sub RemoveNo6Child()
-        Call add_removechild6FromSpread(True)
         Call ClearChildField(6)
+        Call add_removechild6FromSpread(True)
     End Sub
 
     ''' <summary>

@@ -54,7 +54,7 @@ Friend Class frmExtParentPercent
 
             'Display result in amount text fields on form
             If (IsNumeric(PTADJPERCENT.TextDisplay) And IsNumeric(lblLINED5.Text)) Then 'Display Adjustment Result
-                EPTACalc = Val(lblLINED5.Text) * (Val(PTADJPERCENT.TextDisplay) / 100) * -1
+                EPTACalc = Val(lblLINED5.Text) * (Val(PTADJPERCENT.TextDisplay) / 100)
 
                 'Format adjustment amount with sign
                 If EPTACalc < 0 Then
@@ -146,9 +146,8 @@ Friend Class frmExtParentPercent
             If frmMainWin99.EQUALTIMEDK.SelectedIndex = 1 Then
                 _Label2_1.Visible = True
 
-                ' The shared lines use one decimal, and the adjustment is computed from that
-                ' rounded text. For example, 1234.56 becomes 1234.6.
-                lblMOMLINED5.Text = VB6.Format(GetSpecificField("MOMLINED4DK"), "#0.0")
+                ' The shared lines keep their cents, as the single-parent line does.
+                lblMOMLINED5.Text = VB6.Format(GetSpecificField("MOMLINED4DK"), "#0.00")
                 If IsNumeric(GetSpecificField("MOMEPTAPCT")) Then
                     ' With Option Strict Off, the field text is converted implicitly for the
                     ' multiplication. A non-numeric value is caught by the IsNumeric test first.
@@ -197,7 +196,7 @@ Friend Class frmExtParentPercent
             If frmMainWin99.EQUALTIMEMK.SelectedIndex = 1 Then
                 _Label2_0.Visible = True
 
-                lblDADLINED5.Text = VB6.Format(GetSpecificField("DADLINED4MK"), "#0.0")
+                lblDADLINED5.Text = VB6.Format(GetSpecificField("DADLINED4MK"), "#0.00")
 
                 If IsNumeric(GetSpecificField("DADEPTAPCT")) Then
                     PTDADADJPERCENTMK.Text = VB6.Format(GetSpecificField("DADEPTAPCT") * -1, "#0.0")
@@ -408,8 +407,7 @@ Friend Class frmExtParentPercent
         eventArgs.Cancel = Cancel
     End Sub
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-        ' If the save fails, Resume Next continues after the failed statement, so the message is
-        ' shown and the dialog still closes with OK.
+        ' If the save fails, the message is shown and the dialog stays open.
         On Error GoTo ErrHandler
         SetEPTFieldsinKBS()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -418,7 +416,7 @@ Friend Class frmExtParentPercent
         Exit Sub
 ErrHandler:
         MsgBox(Err.Number & ": " & Err.Description)
-        Resume Next
+        Exit Sub
 
     End Sub
     ''' <summary>

@@ -108,7 +108,7 @@ Friend Class frmParentPercent
 			' neither may appear.
 			If FrmMainWin99.EQUALTIMEDK.SelectedIndex = 1 Then
 				_Label2_1.Visible = True
-				lblMOMLINED5.Text = VB6.Format(GetSpecificField("MOMLINED4DK"), "#0.0")
+				lblMOMLINED5.Text = VB6.Format(GetSpecificField("MOMLINED4DK"), "#0.00")
 				If IsNumeric(GetSpecificField("PTMOMADJPERCENTDK")) Then
 					PTMOMADJPERCENTDK.Text = VB6.Format(-(GetSpecificField("PTMOMADJPERCENTDK")), "#0.0")
 				Else : PTMOMADJPERCENTDK.Text = CStr(0)
@@ -141,7 +141,7 @@ Friend Class frmParentPercent
 			End If
 			If FrmMainWin99.EQUALTIMEMK.SelectedIndex = 1 Then
 				_Label2_0.Visible = True
-				lblDADLINED5.Text = VB6.Format(GetSpecificField("DADLINED4MK"), "#0.0")
+				lblDADLINED5.Text = VB6.Format(GetSpecificField("DADLINED4MK"), "#0.00")
 				If IsNumeric(GetSpecificField("PTDADADJPERCENTMK")) Then
 					PTDADADJPERCENTMK.Text = VB6.Format(-(GetSpecificField("PTDADADJPERCENTMK")), "#0.0")
 				Else : PTDADADJPERCENTMK.Text = CStr(0)
@@ -335,9 +335,8 @@ Friend Class frmParentPercent
 
 Err_Handler:
 		MsgBox(CStr(Err.Number) & ": " & Err.Description)
-		' Resume Next continues after the failing call, so a failed save shows its error and the
-		' dialog still closes with OK.
-		Resume Next
+		' A failed save shows its error and the dialog stays open.
+		Exit Sub
 	End Sub
 
 	Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click

@@ -66,6 +66,16 @@ Public Class ChildrenTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub RemovingTheSixthChildClearsItsCells()
+        Ui.Run(Sub()
+                   Win.SSTab1.SelectedIndex = 1
+                   EnterChild(6, "Fay Doe", #1/5/2016#, 0, 0)
+                   Win.cmdDelChild6.PerformClick()
+               End Sub)
+        Assert.Equal({"", ""}, {Ui.Cell("CHILD6NAME"), Ui.Cell("CHILD6BIRTHDATE")})
+    End Sub
+
     ''' <summary>
     ''' Leaving the children's tab with a child that has a name but no birthdate shows the warning
     ''' (ERROR on the birthdate, N/A on the rows not entered) and keeps the user on the tab, at the
@@ -133,62 +143,125 @@ Public Class ChildrenTests
         Assert.Contains("Import NOT performed", Ui.Dialogs.Skip(nDialogs))
     End Sub
 
+    Private Shared Sub Click(f As Form, sButton As String)
+        CType(f.Controls.Find(sButton, True)(0), Button).PerformClick()
+    End Sub
+
     ''' <summary>
-    ''' The dialog shows the workbook's percentage with the opposite sign and writes it back so: a
-    ''' percentage typed and confirmed, then confirmed unchanged, stays as it was, in single custody
-    ''' (one percentage) and in divided custody (one per parent).
+    ''' Opens a percentage dialog through its button on the window nOpen times, in single ("M") or
+    ''' divided ("D") custody with both equal-time answers at index 1 and the cells at the values
+    ''' given; afterEach runs after each. The cells, the custody and the answers are put back after.
     ''' </summary>
-    <Theory>
-    <InlineData("M", "PTADJPERCENT")>
-    <InlineData("D", "PTMOMADJPERCENTDK,PTDADADJPERCENTMK")>
-    Public Sub PercentConfirmedUnchangedKeepsItsSign(sResidential As String, sPercents As String)
-        Dim aNames() As String = sPercents.Split(","c)
-        Dim aShown As New List(Of Double)
-        Dim aCells As New List(Of String)
-        Ui.StartProgram()
-        Ui.OnDialog("Parenting Time Percentage", Sub(f)
-                        For Each sName As String In aNames
-                            f.Controls.Find(sName, True)(0).Text = "20"
-                        Next
-                        DirectCast(f, frmParentPercent).cmdOK.PerformClick()
-                    End Sub)
-        Ui.OnDialog("Parenting Time Percentage", Sub(f)
-                        For Each sName As String In aNames
-                            aShown.Add(Val(f.Controls.Find(sName, True)(0).Text))
-                        Next
-                        DirectCast(f, frmParentPercent).cmdOK.PerformClick()
-                    End Sub)
-        Ui.OnDialog("Parenting Time Percentage", Sub(f)
-                        For Each sName As String In aNames
-                            aShown.Add(Val(f.Controls.Find(sName, True)(0).Text))
-                        Next
-                        DirectCast(f, frmParentPercent).cmdCancel.PerformClick()
-                    End Sub)
+    Private Shared Sub WithPercentDialog(sButton As String, sResidential As String, aCells() As String, aValues() As String, nOpen As Integer, afterEach As Action)
         Ui.Run(Sub()
-                   Dim aOld() As String = aNames.Select(Function(s) CStr(GetSpecificField(s))).ToArray()
+                   Dim aOld() As String = aCells.Select(Function(s) CStr(GetSpecificField(s))).ToArray()
                    Dim nOldMK As Integer = Win.EQUALTIMEMK.SelectedIndex
                    Dim nOldDK As Integer = Win.EQUALTIMEDK.SelectedIndex
                    Dim sOldResidential As String = PutCell("RESIDENTIAL", sResidential)
                    Try
                        Win.EQUALTIMEMK.SelectedIndex = 1
                        Win.EQUALTIMEDK.SelectedIndex = 1
-                       For nOpen As Integer = 1 To 3
-                           Raise(Win.cmdSetPTPercent, "OnClick")
-                           For Each sName As String In aNames
-                               aCells.Add(CStr(GetSpecificField(sName)))
-                           Next
+                       For i As Integer = 0 To If(aValues, {}).Length - 1
+                           PutCell(aCells(i), aValues(i))
+                       Next
+                       For i As Integer = 1 To nOpen
+                           Raise(Field(sButton), "OnClick")
+                           afterEach()
                        Next
                    Finally
                        PutCell("RESIDENTIAL", sOldResidential)
-                       For i As Integer = 0 To aNames.Length - 1
-                           ResetFieldInF1Book(aNames(i), aOld(i), True)
+                       For i As Integer = 0 To aCells.Length - 1
+                           PutCell(aCells(i), aOld(i))
                        Next
                        Win.EQUALTIMEMK.SelectedIndex = nOldMK
                        Win.EQUALTIMEDK.SelectedIndex = nOldDK
                    End Try
                End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Each dialog shows the workbook's percentage with the opposite sign and writes it back so: a
+    ''' percentage typed and confirmed, then confirmed unchanged, stays as it was, in single custody
+    ''' (one percentage) and in divided custody (one per parent).
+    ''' </summary>
+    <Theory>
+    <InlineData("cmdSetPTPercent", "Parenting Time Percentage", "M", "PTADJPERCENT", "PTADJPERCENT")>
+    <InlineData("cmdSetPTPercent", "Parenting Time Percentage", "D", "PTMOMADJPERCENTDK,PTDADADJPERCENTMK", "PTMOMADJPERCENTDK,PTDADADJPERCENTMK")>
+    <InlineData("cmdSetEPTPercent", "Extended Parenting Time Percentage", "M", "PTADJPERCENT", "NONDIVEPTAPCT")>
+    <InlineData("cmdSetEPTPercent", "Extended Parenting Time Percentage", "D", "PTMOMADJPERCENTDK,PTDADADJPERCENTMK", "MOMEPTAPCT,DADEPTAPCT")>
+    Public Sub PercentConfirmedUnchangedKeepsItsSign(sButton As String, sTitle As String, sResidential As String, sFields As String, sCells As String)
+        Dim aNames() As String = sFields.Split(","c)
+        Dim aCellNames() As String = sCells.Split(","c)
+        Dim aShown As New List(Of Double)
+        Dim aCells As New List(Of String)
+        Ui.StartProgram()
+        Ui.OnDialog(sTitle, Sub(f)
+                        For Each sName As String In aNames
+                            f.Controls.Find(sName, True)(0).Text = "20"
+                        Next
+                        Click(f, "cmdOK")
+                    End Sub)
+        For Each sLast As String In {"cmdOK", "cmdCancel"}
+            Ui.OnDialog(sTitle, Sub(f)
+                            For Each sName As String In aNames
+                                aShown.Add(Val(f.Controls.Find(sName, True)(0).Text))
+                            Next
+                            Click(f, sLast)
+                        End Sub)
+        Next
+        WithPercentDialog(sButton, sResidential, aCellNames, Nothing, 3,
+                          Sub() aCells.AddRange(aCellNames.Select(Function(s) CStr(GetSpecificField(s)))))
         Assert.Equal(Enumerable.Repeat("-20", 3 * aNames.Length), aCells)
         Assert.Equal(Enumerable.Repeat(20.0, 2 * aNames.Length), aShown)
+    End Sub
+
+    ''' <summary>
+    ''' A line amount keeps its cents, and its adjustment has the sign of the percentage shown (20 %
+    ''' of 1234.56 is 246.91), on opening as after typing.
+    ''' </summary>
+    <Theory>
+    <InlineData("cmdSetPTPercent", "Parenting Time Percentage", "D", "MOMLINED4DK", "PTMOMADJPERCENTDK", "PTMOMADJPERCENTDK", "lblMOMLINED5", "lblPTMOMADJPERCENTDK")>
+    <InlineData("cmdSetPTPercent", "Parenting Time Percentage", "D", "DADLINED4MK", "PTDADADJPERCENTMK", "PTDADADJPERCENTMK", "lblDADLINED5", "lblPTDADADJPERCENTMK")>
+    <InlineData("cmdSetEPTPercent", "Extended Parenting Time Percentage", "D", "MOMLINED4DK", "MOMEPTAPCT", "PTMOMADJPERCENTDK", "lblMOMLINED5", "lblMOMEPTAAMOUNT")>
+    <InlineData("cmdSetEPTPercent", "Extended Parenting Time Percentage", "D", "DADLINED4MK", "DADEPTAPCT", "PTDADADJPERCENTMK", "lblDADLINED5", "lblDADEPTAAMOUNT")>
+    <InlineData("cmdSetEPTPercent", "Extended Parenting Time Percentage", "M", "DADLINED4", "NONDIVEPTAPCT", "PTADJPERCENT", "lblLINED5", "lblEPTAAMOUNT")>
+    Public Sub LineAmountKeepsItsCentsAndTheAdjustmentItsSign(sButton As String, sTitle As String, sResidential As String, sLineCell As String, sPercentCell As String, sField As String, sLineLabel As String, sAmountLabel As String)
+        Dim aShown As New List(Of String)
+        Ui.StartProgram()
+        Ui.OnDialog(sTitle, Sub(f)
+                        aShown.Add(f.Controls.Find(sLineLabel, True)(0).Text)
+                        aShown.Add(f.Controls.Find(sAmountLabel, True)(0).Text)
+                        f.Controls.Find(sField, True)(0).Text = "20"
+                        aShown.Add(f.Controls.Find(sAmountLabel, True)(0).Text)
+                        Click(f, "cmdCancel")
+                    End Sub)
+        WithPercentDialog(sButton, sResidential, {sLineCell, sPercentCell}, {"1234.56", "-20"}, 1, Sub() Return)
+        Assert.Equal({"1234.56", "246.91", "246.91"}, aShown)
+    End Sub
+
+    ''' <summary>
+    ''' A percentage the user clears is let go when the field is left; OK then shows why it cannot
+    ''' be saved and keeps the dialog open.
+    ''' </summary>
+    <Theory>
+    <InlineData("cmdSetPTPercent", "Parenting Time Percentage")>
+    <InlineData("cmdSetEPTPercent", "Extended Parenting Time Percentage")>
+    Public Sub ClearedPercentageIsNotSavedAndTheDialogStaysOpen(sButton As String, sTitle As String)
+        Dim bOpenAfterOK As Boolean
+        Ui.StartProgram()
+        Dim nDialogs As Integer = Ui.Dialogs.Count
+        Ui.OnDialog(sTitle, Sub(f)
+                        Dim oField As Control = f.Controls.Find("PTADJPERCENT", True)(0)
+                        oField.Text = ""
+                        GetType(Control).GetMethod("OnValidating", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oField, {New ComponentModel.CancelEventArgs()})
+                        Click(f, "cmdOK")
+                        bOpenAfterOK = f.Visible
+                        Click(f, "cmdCancel")
+                    End Sub)
+        Ui.Answer("ZENLELIA", DialogResult.OK)
+        WithPercentDialog(sButton, "M", {"PTADJPERCENT", "NONDIVEPTAPCT"}, Nothing, 1, Sub() Return)
+        Assert.True(bOpenAfterOK)
+        Assert.Equal({sTitle, "ZENLELIA"}, Ui.Dialogs.Skip(nDialogs).ToArray())
     End Sub
 
 End Class
