@@ -80,6 +80,7 @@ Partial Module GARVANEX_KS_Utilities
                 ' A non-numeric maintenance release ends the update before Default.ks8 is
                 ' rewritten, yet the update flag is still cleared at DefFileDone.
                 If Not IsNumeric(vServMR) Then
+                    FileClose(lDefRfFileNum)
                     GoTo DefFileDone
                 End If
             Else
@@ -374,6 +375,8 @@ Partial Module GARVANEX_KS_Utilities
             End While
             FileClose(lDefRfFileNum)
             FileClose(lDefWrFileNum)
+        Else
+            FileClose(lDefRfFileNum)
         End If
 
 ' Reached on success and on every early exit; clearing the flag keeps the update from running

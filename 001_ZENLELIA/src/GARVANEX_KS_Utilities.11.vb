@@ -138,8 +138,10 @@ Partial Module GARVANEX_KS_Utilities
         FileClose(iBackupDefaultNum)
         Exit Function
 VBErrorHandler:
+        FileClose(iDefaultNum, iBackupDefaultNum)
+        If iDefaultNum <> 0 Then FileCopy(strDefaultsFileBackup, strDefaultsFile)
+        MsgBox("There was an error and the default flile could not be updated. Try again or contact techsupport@vendor.example", MsgBoxStyle.Exclamation, "Error")
         Exit Function
-        'Fall through for now
     End Function
 
     Public Sub SaveCurrentFile(ByRef bResave As Boolean)
@@ -334,6 +336,7 @@ ErrorHandler:
                     FrmMainWin99.SUGGDADVISITMK.Visible = False
                     If FrmMainWin99.EQUALTIME.SelectedIndex = 0 Then
                         FrmMainWin99.Label4.Visible = False
+                        FrmMainWin99.SUGGMOMVISIT.Visible = False
                         FrmMainWin99.SUGGDADVISIT.Visible = False
                         FrmMainWin99._Label32_37.Visible = False
                         FrmMainWin99._Label32_38.Visible = False
@@ -389,6 +392,7 @@ ErrorHandler:
                     FrmMainWin99.SUGGDADVISITMK.Visible = False
                     If FrmMainWin99.EQUALTIME.SelectedIndex = 0 Then
                         FrmMainWin99.Label4.Visible = False
+                        FrmMainWin99.SUGGMOMVISIT.Visible = False
                         FrmMainWin99.SUGGDADVISIT.Visible = False
                         FrmMainWin99._Label32_37.Visible = False
                         FrmMainWin99._Label32_38.Visible = False

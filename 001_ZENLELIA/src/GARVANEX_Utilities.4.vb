@@ -248,7 +248,7 @@ SKIP_OKCOUNT:
         If Not bPTMOMADJPERCENTDK And gsVersion = gcKANSAS Then
             'UPGRADE_WARNING: Couldn't resolve default property of object F1Book1.Selection. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
             'UPGRADE_WARNING: Couldn't resolve default property of object F1Book.get_DefinedName(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-            F1Book1.Selection = F1Book1.get_DefinedName("PTDADADJPERCENTDK")
+            F1Book1.Selection = F1Book1.get_DefinedName("PTMOMADJPERCENTDK")
             F1Book1.Entry = CStr(0)
         End If
 

@@ -58,8 +58,8 @@ Partial Module GARVANEX_Utilities
 
         IntLoc = IntLoc + 1
 
-        ' From here on errors never stop the save. After each step Err is checked, logged with the
-        ' current IntLoc and cleared, so IntLoc in the log shows how far the save got.
+        ' Until the file is opened errors do not stop the save. After each step Err is checked,
+        ' logged with the current IntLoc and cleared, so IntLoc in the log shows how far it got.
         On Error Resume Next
         filen2 = ""
         filen2 = GetSetting(sVersion, "FILELIST", "Currentfile", "")
@@ -406,6 +406,9 @@ RETRYFILESAVE:
         End If
 
         Start = Now()
+        ' A file that cannot be opened or written is reported at SaveFileErr, and the book stays
+        ' modified and off the recent list.
+        On Error GoTo SaveFileErr
         ' Output mode creates the file or truncates an existing one, so an overwrite replaces all
         ' earlier content.
         FileOpen(filen, filen2, OpenMode.Output, OpenAccess.Write)
@@ -483,6 +486,8 @@ SaveFileErr:
                 MyResult = MsgBox("Error " & errmsg & Chr(13) & ErrorToString(errmsg), MsgBoxStyle.OkOnly, My.Application.Info.Title)
             End If
         End If
+        FileClose(filen)
+        F1Book1.DoSelChange = True
         F1Book1.Repaint = True
         gRepaintOff = False
 

@@ -169,6 +169,8 @@ ErrSection:
 
             End Select
 
+            FileClose(curFileNumber)
+            f1book1.DoSelChange = True
             f1book1.Repaint = True
             gRepaintOff = False
         End Sub
@@ -221,8 +223,8 @@ ErrSection:
         '*********************************************************************************************
         '*********************************************************************************************
         Sub recallrecentfile(ByRef filenumber As Short)
-            ' ErrSection holds no code, so any run-time error ends the procedure without a
-            ' message.
+            ' Any run-time error ends the procedure at ErrSection, which shows it and turns repainting
+            ' back on.
             On Error GoTo ErrSection
             Dim Answer As Object
             Dim FileFound As Object
@@ -321,6 +323,8 @@ ErrSection:
                                     filelistmanage(filename) 'save's the most recently opened file if the user chooses to save the current file upon the prompting.
                                 End If
                             ElseIf (Answer = MsgBoxResult.Cancel) Then
+                                f1book1.Repaint = True
+                                gRepaintOff = False
                                 Exit Sub
                             End If
                         Else
@@ -369,6 +373,8 @@ ErrSection:
                                     filelistmanage(filename) 'save's the most recently opened file if the user chooses to either save the current file upon the prompting or to not save it and open the file saved above.
                                 End If
                             ElseIf (Answer = MsgBoxResult.Cancel) Then
+                                f1book1.Repaint = True
+                                gRepaintOff = False
                                 Exit Sub
                             End If
                         End If
@@ -510,6 +516,9 @@ ErrSection:
 
             Exit Sub
 ErrSection:
+            MsgBox("Error " & Err.Number & Chr(13) & Err.Description, 48, FullVersionname & "File open error")
+            f1book1.Repaint = True
+            gRepaintOff = False
         End Sub
         '*********************************************************************************************
     End Module

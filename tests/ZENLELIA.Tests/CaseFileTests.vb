@@ -60,17 +60,35 @@ Public Class CaseFileTests
         Assert.Equal(sFile, GetSetting("KS24", "FILELIST", "Currentfile", ""))
     End Sub
 
+    <Fact>
+    Public Sub SaveThatCannotWriteTheFileSaysSoAndKeepsTheCaseModified()
+        Dim sFile As String = Path.Combine(Folder, "no such folder", "case.KS8")
+        Dim nDialogs As Integer = Ui.Dialogs.Count
+        Ui.Answer("Kansas Child Support Calculator", DialogResult.OK)
+        Assert.True(Ui.Run(Function()
+                               F1Book1.Modified = True
+                               SaveSetting("KS24", "FILELIST", "Currentfile", sFile)
+                               savefile(True, 0)
+                               Return F1Book1.Modified
+                           End Function))
+        Assert.Equal({"Kansas Child Support Calculator"}, Ui.Dialogs.Skip(nDialogs).ToArray())
+        Assert.NotEqual(sFile, GetSetting("KS24", "FILELIST", "1", ""))
+    End Sub
+
     <Theory>
     <InlineData(False)>
     <InlineData(True)>
     Public Sub PlainAndEncryptedFilesLoad(bEncrypted As Boolean)
-        Dim sFile As String = CaseFile("case.KS8", bEncrypted, "STATEDATE", "KS24", "PETITIONER", "Ann Doe", "CASENO", "")
+        Dim sFile As String = CaseFile("case.KS8", bEncrypted, "STATEDATE", "KS24", "PETITIONER", "Ann Doe", "CASENO", "", "PTDADADJPERCENTDK", "-0.3")
         Ui.Run(Sub()
                    SetField("CASENO", "stale")
+                   SetField("PTMOMADJPERCENTDK", "-0.2")
                    openfile(sFile, 0)
                End Sub)
         Assert.Equal("Ann Doe", Ui.Cell("PETITIONER"))
         Assert.Equal("", Ui.Cell("CASENO"))
+        ' A file without the mother's divided-custody percentage sets it to 0.
+        Assert.Equal({"0", "-0.3"}, {Ui.Cell("PTMOMADJPERCENTDK"), Ui.Cell("PTDADADJPERCENTDK")})
     End Sub
 
     <Fact>
@@ -161,6 +179,44 @@ Public Class CaseFileTests
             SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
             Ui.Run(Sub() SetField("FIRM", sFirm))
         End Try
+    End Sub
+
+    ''' <summary>A defaults file cut short is put back as it was, and the user is told.</summary>
+    <Fact>
+    Public Sub DefaultsFileThatFailsToUpdateIsKept()
+        Dim sDefaults As String = Path.Combine(Folder, "Default.KS8")
+        File.WriteAllText(sDefaults, """VERSION"",""35.0.0 - MR0""" & vbCrLf & """FIRM""" & vbCrLf)
+        Dim nDialogs As Integer = Ui.Dialogs.Count
+        SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
+        Ui.Answer("Error", DialogResult.OK)
+        Try
+            Ui.Run(Sub() UpdateDefFileWithPrefs())
+        Finally
+            SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
+        End Try
+        Assert.Equal("""VERSION"",""35.0.0 - MR0""" & vbCrLf & """FIRM""" & vbCrLf, File.ReadAllText(sDefaults))
+        Assert.Equal({"Error"}, Ui.Dialogs.Skip(nDialogs).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' At the start after an update, a defaults file of version 18 before release 4 loses the old
+    ''' day-care totals and gains the per-child amounts, once.
+    ''' </summary>
+    <Fact>
+    Public Sub OldDefaultsFileIsUpdatedOnce()
+        Dim sDefaults As String = Path.Combine(Folder, "Default.KS8")
+        File.WriteAllLines(sDefaults, {"""VERSION"",""18.0.0 - MR2""", """DADDAYCOSTS"",""5""", """FIRM"",""Doe Law""", """CHILD1DAYCAREMOMAMT"",""7"""})
+        SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
+        SaveSetting("KS24", "Preferences", "UpdateDefaultFile", "1")
+        Try
+            Ui.Run(Sub() updateDefaultFile())
+        Finally
+            SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
+        End Try
+        Dim aLines() As String = File.ReadAllLines(sDefaults)
+        Assert.Equal({"""FIRM"",""Doe Law""", """CHILD1DAYCAREMOMAMT"",""7""", """CHILD1DAYCAREDADAMT"",""0"""}, aLines.Skip(1).Take(3))
+        Assert.DoesNotContain(aLines, Function(s) s.Contains("DADDAYCOSTS"))
+        Assert.Equal("0", GetSetting("KS24", "Preferences", "UpdateDefaultFile", ""))
     End Sub
 
     <Fact>
