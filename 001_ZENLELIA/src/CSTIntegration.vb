@@ -223,7 +223,7 @@ Error_Handler:
                 If ImportKSCSTCaseData(sOutTags, sOutData) Then
                     'worked fine
                 Else
-
+                    Exit Function
                 End If
             Case "MO"
                 MsgBox("The case you are trying to open is not a currently supported type.", MsgBoxStyle.Information, "Error")

@@ -92,11 +92,13 @@ retryLogin:
 		
 		' First page hit - authenticates user
 		If GARVANEX_Utilities.GetCSTData(sURL, szUser, Post, azarray, azHeaders, SendType, sUnEncodedPostData) Then
-			' A SendType of "1" means accepted; any other value clears the saved login and starts
-			' over.
+			' A SendType of "1" means accepted; any other value clears the saved login and asks for
+			' it again.
 			If SendType <> "1" Then
 				SaveSetting(GARVANEX_Utilities.Get_sVersion, "Preferences", "CSTLogin", "")
+				lblUSER.Text = ""
 				SaveSetting(GARVANEX_Utilities.Get_sVersion, "Preferences", "CSTPWD", "")
+				lblPWD.Text = ""
 				bRetry = True
 				GoTo retryLogin
 			Else 'OK
@@ -127,7 +129,7 @@ retryNow:
 		' Tag 1 means the dialog was confirmed; declining to cancel shows it again.
 		If CDbl(frmS.Tag) <> 1 Then 
 			nResponse = MsgBox("Cancel Open from Alvotra Online?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Cancel?")
-			If nResponse = vbYes Then Exit Function
+			If nResponse = vbYes Then frmS.Dispose() : Exit Function
 			GoTo retryNow
 		End If
 		
@@ -135,6 +137,7 @@ retryNow:
 		szPass = frmS.txtPass.Text
 		
 		frmS.Close()
+		frmS.Dispose()
 		
 Openit: 
 		' Reset so nothing from the sign-in request carries into the case request.

@@ -108,8 +108,13 @@ Public Class CstTests
         Assert.Equal("", GetSetting("KS24", "Preferences", "CSTPWD", "x"))
     End Sub
 
-    <Fact>
-    Public Sub CaseOfAnotherProgramIsRefused()
+    ''' <summary>A case of another program, and a Kansas case whose import stops at a field it cannot read.</summary>
+    <Theory>
+    <InlineData(38)>
+    <InlineData(39)>
+    Public Sub CaseThatCannotBeImportedIsRefused(nCase As Integer)
+        File.WriteAllLines(Path.Combine(Data, "cases", "jdoe", "39.txt"), {"program=KS", "name=Poe v. Poe", "cstcasenum=2024-DM-39",
+            "expiration=2025-06-30", "lastcalc=2024-05-01 13:05:09", "petitioner=Ann Poe", "childcount=1", "momothcs=999"})
         Dim bOpened As Boolean = True
         Dim nDialogs As Integer = Ui.Dialogs.Count
         Ui.Answer("Error", DialogResult.OK)
@@ -118,7 +123,7 @@ Public Class CstTests
                    Dim lst As New frmCSTCaseList
                    lst.lblUSER.Text = "jdoe"
                    lst.lblPWD.Text = "s3cret"
-                   bOpened = lst.OpenCSTCase(38)
+                   bOpened = lst.OpenCSTCase(nCase)
                    lst.Close()
                End Sub)
         Assert.False(bOpened)
