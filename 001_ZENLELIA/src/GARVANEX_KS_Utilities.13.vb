@@ -258,7 +258,7 @@ BADSUB:
             FrmMainWin99.DIRECTPAIDBYDK.Visible = False
             FrmMainWin99.DIRECTPAIDBYDK.TabStop = False
             FrmMainWin99.Label36(13).Visible = False
-            If FrmMainWin99.DIRECTPAIDBYDK.Visible = False Then
+            If FrmMainWin99.DIRECTPAIDBYMK.Visible = False Then
                 FrmMainWin99.Label36(15).Visible = False
                 FrmMainWin99.Label36(16).Visible = False
                 FrmMainWin99.Label36(17).Visible = False
@@ -376,7 +376,7 @@ BADSUB:
             FrmMainWin99.EQUALEXPENSEDK.Visible = False
             FrmMainWin99.EQUALEXPENSEDK.TabStop = False
             FrmMainWin99.Label36(13).Visible = False
-            If FrmMainWin99.DIRECTPAIDBYDK.Visible = False Then
+            If FrmMainWin99.DIRECTPAIDBYMK.Visible = False Then
                 FrmMainWin99.Label36(12).Visible = False
                 FrmMainWin99.Label36(15).Visible = False
                 FrmMainWin99.Label36(16).Visible = False

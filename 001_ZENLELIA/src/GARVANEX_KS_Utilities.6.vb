@@ -102,7 +102,7 @@ Partial Module GARVANEX_KS_Utilities
                     FrmMainWin99._Label32_41.Visible = False
                     FrmMainWin99.TRUSTEEMK.Visible = True
                 End If
-                FrmMainWin99.DEDUCTIONS.Left = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(FrmMainWin99.Frame1(18).Left) + VB6.PixelsToTwipsX(FrmMainWin99.Frame1(18).Width) - VB6.PixelsToTwipsX(FrmMainWin99.DEDUCTIONS.Width) / 2) 'v19.7.1000.5 - was  SNCOMERCTHR (125)
+                FrmMainWin99.DEDUCTIONS.Left = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(FrmMainWin99.Frame1(18).Left) + (VB6.PixelsToTwipsX(FrmMainWin99.Frame1(18).Width) - VB6.PixelsToTwipsX(FrmMainWin99.DEDUCTIONS.Width)) / 2) 'v19.7.1000.5 - was  SNCOMERCTHR (125)
         End Select
 
         '10/14/05 attempt to turn off other objects

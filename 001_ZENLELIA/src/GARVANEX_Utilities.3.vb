@@ -300,7 +300,7 @@ Partial Module GARVANEX_Utilities
                         ' Here any nonzero value is formatted, including negatives, without
                         ' checking the mask. Only exactly zero goes to the zero branch.
                         If F1Book1.Number <> 0 Then
-                            If vBlank Then
+                            If tex = True Then  'show decimals
                                 TX.Text = VB6.Format(F1Book1.Number, "#,###,##0.00;-#,###,##0.00")
                             Else
                                 TX.Text = VB6.Format(F1Book1.Number, "#,###,##0;-#,###,##0")

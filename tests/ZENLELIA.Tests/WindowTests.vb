@@ -67,6 +67,23 @@ Public Class WindowTests
                                     End Function))
     End Sub
 
+    ''' <summary>Both custody layouts centre the deductions field on the frame it lines up with.</summary>
+    <Fact>
+    Public Sub DeductionsFieldIsCentredInEitherLayout()
+        Dim aLeft() As Integer = Ui.Run(Function()
+                                            Dim sOld As String = CStr(GetSpecificField("RESIDENTIAL"))
+                                            Try
+                                                SetCUSTODIALDisplay("M")
+                                                Dim nFirst As Integer = Win.DEDUCTIONS.Left
+                                                SetCUSTODIALDisplay("D")
+                                                Return {nFirst, Win.DEDUCTIONS.Left}
+                                            Finally
+                                                SetCUSTODIALDisplay(sOld)
+                                            End Try
+                                        End Function)
+        Assert.Equal(aLeft(0), aLeft(1))
+    End Sub
+
     ''' <summary>The formats ReFreshLabels gives the window's labels: "#,###,##0", "PERCENT", "#0.0".</summary>
     <Theory>
     <InlineData("MOMTOTINC", "MOMTOTINC", "12345.6", "12,346")>
