@@ -407,6 +407,7 @@ end_PutUpdatesToRegistry:
 		Exit Function
 err_PutUpdatesToRegistry: 
 		writeLogItem("ERROR in PutUpdatesToRegistry:" & Err.Number & Err.Description, False)
+		FileClose(val)
 		Resume end_PutUpdatesToRegistry
 	End Function
 	

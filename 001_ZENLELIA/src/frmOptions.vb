@@ -277,9 +277,10 @@ Friend Class frmOptions
         MsgBox("Done! Review the settings and click SAVE", MsgBoxStyle.Information, "Recall Options")
 
         Exit Sub
-' Any runtime error above lands here and ends the routine with no message. Controls set before the
-' error keep their recalled values, and the "Done" box is never shown.
+' Any runtime error above lands here and is shown. Controls set before the error keep their
+' recalled values, and the "Done" box is never shown.
 RollBack:
+        MsgBox("The settings from last year could not all be recalled: " & Err.Description, MsgBoxStyle.Exclamation, "Recall Options")
 
     End Sub
 

@@ -359,17 +359,16 @@ SubError1:
                     sArg3 = sArg3 & sTempStr
                 End If
 
-            Else 'handle the white space
-                ' Every whitespace character moves to the next slot, not just each run of
-                ' whitespace. With "a  b", b goes into sArg3 while iNumArgs is 2. A leading space
-                ' likewise starts filling at sArg2.
+            ElseIf Not bLastCharSpace Then 'handle the white space
+                ' Each run of whitespace after an argument moves to the next slot once; leading
+                ' and repeated whitespace is skipped.
                 bLastCharSpace = True
                 If iCharType = 1 Then
                     iCharType = 2
                 ElseIf iCharType = 2 Then
                     iCharType = 3
                 Else
-                    ' The third whitespace character ends the scan whatever follows.
+                    ' Whitespace after the third argument ends the scan whatever follows.
                     Exit For 'we're only looking for 3 args so bail out
                 End If
 
@@ -479,7 +478,7 @@ SubError1:
 
             hKeyLen = Len(KeyPath)
 
-            ErrNum = RegOpenKeyEx(lGenRootKey, KeyPath, hKeyLen, KEY_READ, hKey)
+            ErrNum = RegOpenKeyEx(lGenRootKey, KeyPath, 0, KEY_READ, hKey)
             If ErrNum = 0 Then 'found a value so exit the loop
                 Exit For
             End If
@@ -505,6 +504,7 @@ SubError1:
 
         ' The empty value name reads the key's default value, which is used as the install folder.
         ErrNum = RegQueryValueEx(hKey, "", 0, nValueType, sKeyHolder, hKeyVal)
+        RegCloseKey(hKey)
 
         Temp = Left(sKeyHolder, hKeyVal - 1)
         sEXEpath = Temp
