@@ -138,6 +138,10 @@ Partial Module GARVANEX_KS_Utilities
         FileClose(iBackupDefaultNum)
         Exit Function
 VBErrorHandler:
+        Resume RestoreDefaults
+RestoreDefaults:
+        ' A default file cut short is put back from the backup, and the user is told.
+        On Error Resume Next
         FileClose(iDefaultNum, iBackupDefaultNum)
         If iDefaultNum <> 0 Then FileCopy(strDefaultsFileBackup, strDefaultsFile)
         MsgBox("There was an error and the default flile could not be updated. Try again or contact techsupport@vendor.example", MsgBoxStyle.Exclamation, "Error")

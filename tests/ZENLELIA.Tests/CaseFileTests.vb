@@ -63,6 +63,7 @@ Public Class CaseFileTests
     <Fact>
     Public Sub SaveThatCannotWriteTheFileSaysSoAndKeepsTheCaseModified()
         Dim sFile As String = Path.Combine(Folder, "no such folder", "case.KS8")
+        Ui.StartProgram()
         Dim nDialogs As Integer = Ui.Dialogs.Count
         Ui.Answer("Kansas Child Support Calculator", DialogResult.OK)
         Assert.True(Ui.Run(Function()
@@ -186,6 +187,7 @@ Public Class CaseFileTests
     Public Sub DefaultsFileThatFailsToUpdateIsKept()
         Dim sDefaults As String = Path.Combine(Folder, "Default.KS8")
         File.WriteAllText(sDefaults, """VERSION"",""35.0.0 - MR0""" & vbCrLf & """FIRM""" & vbCrLf)
+        Ui.StartProgram()
         Dim nDialogs As Integer = Ui.Dialogs.Count
         SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         Ui.Answer("Error", DialogResult.OK)
@@ -206,6 +208,7 @@ Public Class CaseFileTests
     Public Sub OldDefaultsFileIsUpdatedOnce()
         Dim sDefaults As String = Path.Combine(Folder, "Default.KS8")
         File.WriteAllLines(sDefaults, {"""VERSION"",""18.0.0 - MR2""", """DADDAYCOSTS"",""5""", """FIRM"",""Doe Law""", """CHILD1DAYCAREMOMAMT"",""7"""})
+        Ui.StartProgram()
         SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         SaveSetting("KS24", "Preferences", "UpdateDefaultFile", "1")
         Try
