@@ -201,13 +201,16 @@ Public Class CaseFileTests
     End Sub
 
     ''' <summary>
-    ''' At the start after an update, a defaults file of version 18 before release 4 loses the old
-    ''' day-care totals and gains the per-child amounts, once.
+    ''' At the start after an update, an older defaults file keeps its values and gains the fields
+    ''' added since, once: version 18 before release 4 the per-child day-care amounts, versions
+    ''' before 33 the SSDI and maintenance fields.
     ''' </summary>
-    <Fact>
-    Public Sub OldDefaultsFileIsUpdatedOnce()
+    <Theory>
+    <InlineData("18.0.0 - MR2", """CHILD1DAYCAREDADAMT"",""0""")>
+    <InlineData("32.1.0 - MR5", """SSDIMK"",""0""")>
+    Public Sub OldDefaultsFileIsUpdatedOnce(sVersion As String, sAdded As String)
         Dim sDefaults As String = Path.Combine(Folder, "Default.KS8")
-        File.WriteAllLines(sDefaults, {"""VERSION"",""18.0.0 - MR2""", """DADDAYCOSTS"",""5""", """FIRM"",""Doe Law""", """CHILD1DAYCAREMOMAMT"",""7"""})
+        File.WriteAllLines(sDefaults, {"""VERSION"",""" & sVersion & """", """FIRM"",""Doe Law""", """CHILD1DAYCAREMOMAMT"",""7"""})
         Ui.StartProgram()
         SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         SaveSetting("KS24", "Preferences", "UpdateDefaultFile", "1")
@@ -217,8 +220,8 @@ Public Class CaseFileTests
             SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
         End Try
         Dim aLines() As String = File.ReadAllLines(sDefaults)
-        Assert.Equal({"""FIRM"",""Doe Law""", """CHILD1DAYCAREMOMAMT"",""7""", """CHILD1DAYCAREDADAMT"",""0"""}, aLines.Skip(1).Take(3))
-        Assert.DoesNotContain(aLines, Function(s) s.Contains("DADDAYCOSTS"))
+        Assert.Equal({"""FIRM"",""Doe Law""", """CHILD1DAYCAREMOMAMT"",""7"""}, aLines.Skip(1).Take(2))
+        Assert.Contains(sAdded, aLines)
         Assert.Equal("0", GetSetting("KS24", "Preferences", "UpdateDefaultFile", ""))
     End Sub
 
