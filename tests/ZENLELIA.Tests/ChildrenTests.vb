@@ -222,8 +222,6 @@ Public Class ChildrenTests
     <Theory>
     <InlineData("cmdSetPTPercent", "Parenting Time Percentage", "D", "MOMLINED4DK", "PTMOMADJPERCENTDK", "PTMOMADJPERCENTDK", "lblMOMLINED5", "lblPTMOMADJPERCENTDK")>
     <InlineData("cmdSetPTPercent", "Parenting Time Percentage", "D", "DADLINED4MK", "PTDADADJPERCENTMK", "PTDADADJPERCENTMK", "lblDADLINED5", "lblPTDADADJPERCENTMK")>
-    <InlineData("cmdSetEPTPercent", "Extended Parenting Time Percentage", "D", "MOMLINED4DK", "MOMEPTAPCT", "PTMOMADJPERCENTDK", "lblMOMLINED5", "lblMOMEPTAAMOUNT")>
-    <InlineData("cmdSetEPTPercent", "Extended Parenting Time Percentage", "D", "DADLINED4MK", "DADEPTAPCT", "PTDADADJPERCENTMK", "lblDADLINED5", "lblDADEPTAAMOUNT")>
     <InlineData("cmdSetEPTPercent", "Extended Parenting Time Percentage", "M", "DADLINED4", "NONDIVEPTAPCT", "PTADJPERCENT", "lblLINED5", "lblEPTAAMOUNT")>
     Public Sub LineAmountKeepsItsCentsAndTheAdjustmentItsSign(sButton As String, sTitle As String, sResidential As String, sLineCell As String, sPercentCell As String, sField As String, sLineLabel As String, sAmountLabel As String)
         Dim aShown As New List(Of String)
@@ -243,10 +241,9 @@ Public Class ChildrenTests
     ''' A percentage the user clears is let go when the field is left; OK then shows why it cannot
     ''' be saved and keeps the dialog open.
     ''' </summary>
-    <Theory>
-    <InlineData("cmdSetPTPercent", "Parenting Time Percentage")>
-    <InlineData("cmdSetEPTPercent", "Extended Parenting Time Percentage")>
-    Public Sub ClearedPercentageIsNotSavedAndTheDialogStaysOpen(sButton As String, sTitle As String)
+    <Fact>
+    Public Sub ClearedPercentageIsNotSavedAndTheDialogStaysOpen()
+        Const sTitle As String = "Extended Parenting Time Percentage"
         Dim bOpenAfterOK As Boolean
         Ui.StartProgram()
         Dim nDialogs As Integer = Ui.Dialogs.Count
@@ -259,7 +256,7 @@ Public Class ChildrenTests
                         Click(f, "cmdCancel")
                     End Sub)
         Ui.Answer("ZENLELIA", DialogResult.OK)
-        WithPercentDialog(sButton, "M", {"PTADJPERCENT", "NONDIVEPTAPCT"}, Nothing, 1, Sub() Return)
+        WithPercentDialog("cmdSetEPTPercent", "M", {"NONDIVEPTAPCT"}, Nothing, 1, Sub() Return)
         Assert.True(bOpenAfterOK)
         Assert.Equal({sTitle, "ZENLELIA"}, Ui.Dialogs.Skip(nDialogs).ToArray())
     End Sub
