@@ -8,7 +8,6 @@ Partial Module GARVANEX_Utilities
     ''' not listed keep their text.
     ''' </summary>
     Public Sub RefreshContainerLabels(oLControl As Control)
-        Dim vBlank As Object
         Dim DisplayGTNLabel As AxSftMaskArray
         ' Any failing lookup or conversion is logged, and execution resumes at the next statement,
         ' so one bad cell does not stop the rest of the refresh.

@@ -386,7 +386,7 @@ SubError1:
         Dim lFiles As Object
         Dim i As Object
 
-        Dim ErrNum, hKey, hKeyLen, hKeyVal As Int32
+        Dim ErrNum, hKey, hKeyVal As Int32
         Dim KeyPath As String
         Dim sKeyHolder, sVersion As String
         Dim sKeyName As String
@@ -475,8 +475,6 @@ SubError1:
                     KeyPath = "Software\Adobe\Adobe Acrobat\10.0\Installpath"
 
             End Select
-
-            hKeyLen = Len(KeyPath)
 
             ErrNum = RegOpenKeyEx(lGenRootKey, KeyPath, 0, KEY_READ, hKey)
             If ErrNum = 0 Then 'found a value so exit the loop
