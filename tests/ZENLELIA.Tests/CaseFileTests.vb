@@ -43,6 +43,16 @@ Public Class CaseFileTests
         ResetFieldInF1Book(sName, sValue, False)
     End Sub
 
+    ''' <summary>Runs code on the program's thread with the defaults folder setting at this test's folder, then back at the shipped files.</summary>
+    Private Sub RunWithDefaultsHere(act As Action)
+        SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
+        Try
+            Ui.Run(act)
+        Finally
+            SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub SaveThenOpenGivesBackTheValues()
         Dim sFile As String = Path.Combine(Folder, "Roe v Roe.KS8")
@@ -143,19 +153,17 @@ Public Class CaseFileTests
     Public Sub SavedDefaultsStartTheNewCase()
         Ui.StartProgram()
         Dim sFirm As String = Ui.Cell("FIRM")
-        SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         Try
-            Ui.Run(Sub()
-                       SetField("FIRM", "Roe & Roe, LLC")
-                       saveDefaultfile()
-                       SetField("FIRM", "Other Firm")
-                       SaveSetting("KS24", "FILELIST", "Currentfile", "/cases/old.KS8")
-                       openfile(Path.Combine(Folder, "Default.KS8"), 0)
-                   End Sub)
+            RunWithDefaultsHere(Sub()
+                                    SetField("FIRM", "Roe & Roe, LLC")
+                                    saveDefaultfile()
+                                    SetField("FIRM", "Other Firm")
+                                    SaveSetting("KS24", "FILELIST", "Currentfile", "/cases/old.KS8")
+                                    openfile(Path.Combine(Folder, "Default.KS8"), 0)
+                                End Sub)
             Assert.Equal("Roe & Roe, LLC", Ui.Cell("FIRM"))
             Assert.Equal("", GetSetting("KS24", "FILELIST", "Currentfile", "x"))
         Finally
-            SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
             Ui.Run(Sub() SetField("FIRM", sFirm))
         End Try
     End Sub
@@ -165,19 +173,17 @@ Public Class CaseFileTests
         Ui.StartProgram()
         Dim sFirm As String = Ui.Cell("FIRM")
         File.Copy(Path.Combine(Ui.AppDir, "Default.KS8"), Path.Combine(Folder, "Default.KS8"))
-        SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         Try
-            Ui.Run(Sub()
-                       SetField("FIRM", "Doe Law Office")
-                       SetField("PETITIONER", "Not a preference")
-                       UpdateDefFileWithPrefs()
-                       SetField("FIRM", "")
-                       openfile(Path.Combine(Folder, "Default.KS8"), 0)
-                   End Sub)
+            RunWithDefaultsHere(Sub()
+                                    SetField("FIRM", "Doe Law Office")
+                                    SetField("PETITIONER", "Not a preference")
+                                    UpdateDefFileWithPrefs()
+                                    SetField("FIRM", "")
+                                    openfile(Path.Combine(Folder, "Default.KS8"), 0)
+                                End Sub)
             Assert.Equal("Doe Law Office", Ui.Cell("FIRM"))
             Assert.Equal("", Ui.Cell("PETITIONER"))
         Finally
-            SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
             Ui.Run(Sub() SetField("FIRM", sFirm))
         End Try
     End Sub
@@ -189,13 +195,8 @@ Public Class CaseFileTests
         File.WriteAllText(sDefaults, """VERSION"",""35.0.0 - MR0""" & vbCrLf & """FIRM""" & vbCrLf)
         Ui.StartProgram()
         Dim nDialogs As Integer = Ui.Dialogs.Count
-        SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         Ui.Answer("Error", DialogResult.OK)
-        Try
-            Ui.Run(Sub() UpdateDefFileWithPrefs())
-        Finally
-            SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
-        End Try
+        RunWithDefaultsHere(Sub() UpdateDefFileWithPrefs())
         Assert.Equal("""VERSION"",""35.0.0 - MR0""" & vbCrLf & """FIRM""" & vbCrLf, File.ReadAllText(sDefaults))
         Assert.Equal({"Error"}, Ui.Dialogs.Skip(nDialogs).ToArray())
     End Sub
@@ -212,13 +213,8 @@ Public Class CaseFileTests
         Dim sDefaults As String = Path.Combine(Folder, "Default.KS8")
         File.WriteAllLines(sDefaults, {"""VERSION"",""" & sVersion & """", """FIRM"",""Doe Law""", """CHILD1DAYCAREMOMAMT"",""7"""})
         Ui.StartProgram()
-        SaveSetting("KS24", "Preferences", "Def_file_locs", Folder & Path.DirectorySeparatorChar)
         SaveSetting("KS24", "Preferences", "UpdateDefaultFile", "1")
-        Try
-            Ui.Run(Sub() updateDefaultFile())
-        Finally
-            SaveSetting("KS24", "Preferences", "Def_file_locs", Ui.AppDir)
-        End Try
+        RunWithDefaultsHere(Sub() updateDefaultFile())
         Dim aLines() As String = File.ReadAllLines(sDefaults)
         Assert.Equal({"""FIRM"",""Doe Law""", """CHILD1DAYCAREMOMAMT"",""7"""}, aLines.Skip(1).Take(2))
         Assert.Contains(sAdded, aLines)
