@@ -175,6 +175,7 @@ Module CSTIntegration
                 fCSTwin.fpSpread1.UserColAction = FPSpreadADO.UserColActionConstants.UserColActionSort
 
                 fCSTwin.ShowDialog()
+                LoadCSTCaseList = True
 
             Else
                 MsgBox("No Cases Exist for this login!", MsgBoxStyle.Information, "Open From Alvotra Online")
@@ -185,6 +186,7 @@ Module CSTIntegration
 
 Error_Handler_Exit:
         On Error Resume Next
+        fCSTwin.Dispose()
         Exit Function
 Error_Handler:
         MsgBox(Err.Description & vbCrLf & "in Case List Import Function of Restfunctions.vb", vbExclamation + vbOKOnly, "Error")
