@@ -136,6 +136,7 @@ Partial Module GARVANEX_KS_Utilities
         Loop
         FileClose(iDefaultNum)
         FileClose(iBackupDefaultNum)
+        UpdateDefFileWithPrefs = True
         Exit Function
 VBErrorHandler:
         Resume RestoreDefaults

@@ -86,6 +86,7 @@ errorhandler:
         Dim ertemp As Integer
         ertemp = Err.Number
         writeLogItem("VersionPriorToAO284 Module - ERROR  = " & ertemp & " - " & ErrorToString(ertemp), False)
+        If fhandle <> 0 Then FileClose(fhandle)
         ' Any error, such as a missing file or fewer than two fields, returns False. That means no
         ' warning is shown, and the labels are positioned from the file instead.
         VersionPriorToAO284 = False

@@ -167,8 +167,8 @@ Partial Module GARVANEX_Utilities
                 End If
                 ' The old name is renamed, so the value is written under DEDUCTIONS.
                 If sFieldname = "STANDEDUCT" Then sFieldname = "DEDUCTIONS"
-                If sFieldname = "STANDEDUCTDK" Then sFieldname = "DEDUCTIONS_DK" : GoTo NEXT_LOOP
-                If sFieldname = "STANDEDUCTMK" Then sFieldname = "DEDUCTIONS_MK" : GoTo NEXT_LOOP
+                If sFieldname = "STANDEDUCTDK" Then sFieldname = "DEDUCTIONS_DK"
+                If sFieldname = "STANDEDUCTMK" Then sFieldname = "DEDUCTIONS_MK"
             End If
 			
 			

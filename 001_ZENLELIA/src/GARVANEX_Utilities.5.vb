@@ -455,7 +455,7 @@ SKIPCELLS:
 
         F1Book1.Sheet = 1
         Application.DoEvents()
-        FrmMainWin99.Text = My.Application.Info.Title & "  -  " & FrmMainWin99.CommonDialog1Open.FileName
+        FrmMainWin99.Text = My.Application.Info.Title & "  -  " & filen2
         Finish = Now()
         ' DateDiff counts whole second boundaries, so a save under one second usually logs 0.
         TotalTime = DateDiff(DateInterval.Second, Start, Finish)

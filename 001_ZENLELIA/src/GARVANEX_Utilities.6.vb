@@ -255,6 +255,7 @@ ErrSection:
                 'Instead of taking the constant this takes the file at the given scope from the Windows Regisrty
                 'Each program that is run by this application will be store the currently running file with the key "file1.file8" or "file2"
                 filename = GetSetting(VersionString, "FILELIST", CStr(filenumber), "")
+                CurPrefFile = filename
 
                 If ok_to_get_file(filename) Then
                     ' Repainting stays off while the sheet is cleared and reloaded, and it is
