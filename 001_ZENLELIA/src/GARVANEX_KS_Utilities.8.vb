@@ -564,10 +564,9 @@ ContinueLoading:
 
         Exit Sub
 
-' Any error raised while this handler is active resumes at the statement after the failing one, so
-' startup carries on; lStep records how far Main had got.
+' Any error raised while this handler is active is logged with lStep, how far Main had got, and
+' resumes at the statement after the failing one, so startup carries on.
 ErrorHandler:
-        Resume Next
 Sub_Error:
 
         FrmMainWin99.Enabled = True
@@ -591,7 +590,7 @@ Sub_Error:
         startTime = VB.Timer
         i = 0
 
-        Do While VB.Timer < startTime + iNumber
+        Do While VB.Timer < startTime + iNumber And VB.Timer >= startTime
 
             System.Windows.Forms.Application.DoEvents()
 

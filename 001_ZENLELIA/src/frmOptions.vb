@@ -57,7 +57,7 @@ Friend Class frmOptions
         Dim sQuery As String
         ' This takes the first two characters plus the last two as a number minus one. For
         ' example, "AB24" gives "AB23".
-        sQuery = Microsoft.VisualBasic.Left(sVersion, 2) & CStr(CInt(Microsoft.VisualBasic.Right(sVersion, 2)) - 1)
+        sQuery = Microsoft.VisualBasic.Left(sVersion, 2) & Format(CInt(Microsoft.VisualBasic.Right(sVersion, 2)) - 1, "00")
         ' InstallType serves as a marker. If it is absent, the default "n/a" comes back and the
         ' previous-year profile is treated as never written.
         If EVTADOREgSettings.GetBSSetting(sQuery, "Preferences", "InstallType", "n/a") = "n/a" Then
@@ -501,7 +501,7 @@ DollarFee_CheckedChanged_Exit:
         Dim y As String = GARVANEX_Utilities.Get_sVersion
         ' This is the same previous-year lookup as the recall button uses. The button stays
         ' disabled when no profile exists.
-        Dim SQuery As String = Microsoft.VisualBasic.Left(y, 2) & CStr(CInt(Microsoft.VisualBasic.Right(y, 2)) - 1)
+        Dim SQuery As String = Microsoft.VisualBasic.Left(y, 2) & Format(CInt(Microsoft.VisualBasic.Right(y, 2)) - 1, "00")
         If EVTADOREgSettings.GetBSSetting(SQuery, "Preferences", "InstallType", "n/a") = "n/a" Then
             cmdGetPrevYearSettings.Enabled = False
         End If
