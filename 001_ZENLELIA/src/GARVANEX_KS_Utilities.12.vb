@@ -117,9 +117,9 @@ Partial Module GARVANEX_KS_Utilities
             If CheckThis <> "" Then
                 sMessage = sMessage & "                            Found updated rules file " & CheckThis & vbNewLine
 
-                ' Only a later match with a number at positions 4 to 9 is weighed, as the first is.
-                ' With major 3, minor 5, a name with "030512" there gives 30512.
-                If IsNumeric(VB.Mid(CheckThis, 4, 6)) Then Lit_Len = CInt(VB.Mid(CheckThis, 4, 6))
+                ' Only a later match with a number at positions 4 to 9 is weighed, as the first is;
+                ' any other counts as 0. With major 3, minor 5, "030512" there gives 30512.
+                If IsNumeric(VB.Mid(CheckThis, 4, 6)) Then Lit_Len = CInt(VB.Mid(CheckThis, 4, 6)) Else Lit_Len = 0
                 ' A later match replaces the current choice only if its number is strictly higher
                 ' and character 10 is not "E". A tie keeps the first file found.
                 If Lit_Len > found_icf And VB.Mid(CheckThis, 10, 1) <> "E" Then
