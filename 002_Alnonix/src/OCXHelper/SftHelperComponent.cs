@@ -129,11 +129,9 @@ namespace Alnonix.OCXHelper
 		public void Draw(IntPtr hDC, IntPtr imgIUnknown, int x, int y, int w, int h)
         {
             Image oImage;
-            Object oImageObj;
             Graphics oGr;
 
-            oImageObj = Marshal.GetObjectForIUnknown(imgIUnknown);
-            oImage = (Image)oImageObj;
+            oImage = (Image)Marshal.GetObjectForIUnknown(imgIUnknown);
 
             oGr = Graphics.FromHdc(hDC);
             oGr.DrawImage(oImage, x, y, w, h);
@@ -145,8 +143,7 @@ namespace Alnonix.OCXHelper
             Image oImage;
 
             // Width and Height are the image size in pixels.
-            Object oImageObj = Marshal.GetObjectForIUnknown(imgIUnknown);
-            oImage = (Image)oImageObj;
+            oImage = (Image)Marshal.GetObjectForIUnknown(imgIUnknown);
             w = oImage.Width;
             h = oImage.Height;
         }

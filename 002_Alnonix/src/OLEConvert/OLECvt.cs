@@ -70,14 +70,11 @@ namespace Alnonix.OLEConvert
 		/// <returns>A new image representing the IPictureDisp.</returns>
 		public static Image ToImage(stdole.IPictureDisp pic) 
 		{
-			Image imgRet;
-
             // Any failure of the AxHost conversion is swallowed so that the raw handle path below
             // can be tried.
             try
             {
-				imgRet = GetPictureFromIPictureDisp(pic);
-                return imgRet;
+				return GetPictureFromIPictureDisp(pic);
             }
             catch (Exception)
             {
@@ -87,13 +84,11 @@ namespace Alnonix.OLEConvert
 			// metafile, gives null.
 			if (pic.Type == 1)
 			{
-                imgRet = Image.FromHbitmap((IntPtr)pic.Handle, (IntPtr)pic.hPal);
-                return imgRet;
+                return Image.FromHbitmap((IntPtr)pic.Handle, (IntPtr)pic.hPal);
 			}
 			else if (pic.Type == 3)
 			{
-                imgRet = Bitmap.FromHicon((IntPtr)pic.Handle);
-                return imgRet;
+                return Bitmap.FromHicon((IntPtr)pic.Handle);
 			}
 			
 			return null;
