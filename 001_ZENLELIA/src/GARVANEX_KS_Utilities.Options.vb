@@ -15,9 +15,9 @@ Imports System.Runtime.InteropServices.Marshal
 Partial Module GARVANEX_KS_Utilities
     Public Sub GetPrefs()
         Dim s As String = ""
-        Dim tDef_Cover As String
+        Dim tDef_Worksheet As String
         Dim tDef_Details As String
-        Dim tDef_SaveasPDFs As String
+        Dim tDef_Cover As String
         Dim tdef_dir As String
         Dim tDef_Attorney As String = ""
         Dim tDef_stAddress As String = ""
@@ -40,7 +40,7 @@ Partial Module GARVANEX_KS_Utilities
         Dim tAttEsig As String
         ' The first call fills the document and splash settings. The second fills the payee,
         ' attorney, fee and label settings.
-        getprefFromReg(Get_sVersion(), tDef_Cover, tDef_Details, tDef_SaveasPDFs, tdef_dir, tDef_SplashMain, tDef_Splashnewfam, tDef_SplashWhatsNew, tAttEsig)
+        getprefFromReg(Get_sVersion(), tDef_Worksheet, tDef_Details, tDef_Cover, tdef_dir, tDef_SplashMain, tDef_Splashnewfam, tDef_SplashWhatsNew, tAttEsig)
         Dim useJocoGuidelines As String
         GetKSPrefs(Get_sVersion(), s, tDef_Attorney, tDef_stAddress, tDef_Address2, tDef_City, tDef_PhoneNo, tDef_DollarFee,
                    tDef_MaxFee, tDef_Percentage, tMotherLabel, tFatherLabel, tDef_attyname, tDef_MaintPercent,
@@ -64,7 +64,7 @@ Partial Module GARVANEX_KS_Utilities
         End Select
         ' Flags are stored as the strings "True" and "False". With Option Compare Text, any other
         ' value leaves the box unchecked.
-        If tDef_Cover = "True" Then
+        If tDef_Worksheet = "True" Then
             frmOptions.Worksheet.CheckState = System.Windows.Forms.CheckState.Checked
         Else
             frmOptions.Worksheet.CheckState = System.Windows.Forms.CheckState.Unchecked
@@ -74,7 +74,7 @@ Partial Module GARVANEX_KS_Utilities
         Else
             frmOptions.Details.CheckState = System.Windows.Forms.CheckState.Unchecked
         End If
-        If tDef_SaveasPDFs = "True" Then
+        If tDef_Cover = "True" Then
             frmOptions.Cover.CheckState = System.Windows.Forms.CheckState.Checked
         Else
             frmOptions.Cover.CheckState = System.Windows.Forms.CheckState.Unchecked
