@@ -296,14 +296,14 @@ WARPED:
         ' PERCENTAGE makes CDbl fail, and tfees3 is left unset.
         On Error Resume Next
         Dim ddefaults As Object
-        Dim dCAddress As String
-        Dim dCAddress2, dCCityState, tAttEsig As String
-        Dim dCFax As String
+        Dim dCFirm As String
+        Dim dCAddress2, dCStAddress, tAttEsig As String
+        Dim dCCityState As String
 
-        Dim tdef_SaveasPDFs, tdef_Details As String
-        Dim tdef_cover As String
-        Dim aProcSteps As String
-        Dim tdef_contributions As String
+        Dim tdef_Cover, tdef_Details As String
+        Dim tdef_Worksheet As String
+        Dim tForWho As String
+        Dim tdef_MaintPercent As String
         Dim tfees As String
         Dim tfees2 As String
         Dim tfees3 As String
@@ -312,49 +312,47 @@ WARPED:
 
         Dim tShowMain As String
         Dim tShowNew As String
-        Dim tShowJudge As String
-        Dim tMotorCyle, tSCount As String
+        Dim tPrintAsOneFile As String
+        Dim tMotherLabel, tFatherLabel As String
         Dim tphon As String
 
 
-        ' The first checked button wins. If none is checked, aProcSteps stays Nothing.
+        ' The first checked button wins. If none is checked, tForWho stays Nothing.
         If frmOptions.Mother.Checked Then
-            aProcSteps = "M"
+            tForWho = "M"
         ElseIf frmOptions.Father.Checked Then
-            aProcSteps = "F"
+            tForWho = "F"
         ElseIf frmOptions.Court.Checked Then
-            aProcSteps = "C"
+            tForWho = "C"
         ElseIf frmOptions.Trustee.Checked Then
-            aProcSteps = "T"
+            tForWho = "T"
         ElseIf frmOptions.Hearing.Checked Then
-            aProcSteps = "A"
+            tForWho = "A"
         ElseIf frmOptions.SRS.Checked Then
-            aProcSteps = "S"
+            tForWho = "S"
         End If
 
-        ' A value of 1 means Checked. An indeterminate box is saved as "False".
-        If frmOptions.Worksheet.CheckState = 1 Then
-            tdef_cover = "True"
+        ' An indeterminate box is saved as "False".
+        If frmOptions.Worksheet.CheckState = System.Windows.Forms.CheckState.Checked Then
+            tdef_Worksheet = "True"
         Else
-            tdef_cover = "False"
+            tdef_Worksheet = "False"
         End If
-        If frmOptions.Details.CheckState = 1 Then
+        If frmOptions.Details.CheckState = System.Windows.Forms.CheckState.Checked Then
             tdef_Details = "True"
         Else
             tdef_Details = "False"
         End If
-        If frmOptions.Cover.CheckState = 1 Then
-            tdef_SaveasPDFs = "True"
+        If frmOptions.Cover.CheckState = System.Windows.Forms.CheckState.Checked Then
+            tdef_Cover = "True"
         Else
-            tdef_SaveasPDFs = "False"
+            tdef_Cover = "False"
         End If
 
-        ' These names do not match what they hold; only the argument position in the three save
-        ' calls below decides where each value is stored.
-        dCAddress = frmOptions.Attorney.Text  'ATTORNEY NAME
-        dCCityState = frmOptions.StAddress.Text 'ADDRESS
+        dCFirm = frmOptions.Attorney.Text  'ATTORNEY NAME
+        dCStAddress = frmOptions.StAddress.Text 'ADDRESS
         dCAddress2 = frmOptions.Address2.Text
-        dCFax = frmOptions.CityState.Text 'CITY STATE
+        dCCityState = frmOptions.CityState.Text 'CITY STATE
         ' A phone mask with no digits entered shows only its punctuation, and that is saved as
         ' empty.
         If Trim(frmOptions.PhoneNo.TextDisplay) <> "(   )    -" Then
@@ -386,25 +384,25 @@ WARPED:
         End If
         ' The label boxes are saved even when hidden. GetPrefs fills them with the stored label in
         ' every case, so a standard label also round-trips through them.
-        tMotorCyle = frmOptions.txtFORMOTHERUSE.Text
-        tSCount = frmOptions.txtFORFATHERUSE.Text
+        tMotherLabel = frmOptions.txtFORMOTHERUSE.Text
+        tFatherLabel = frmOptions.txtFORFATHERUSE.Text
         tAttyname = frmOptions.ATTORNEYNAME.Text
         tDefDir = frmOptions.Def_directory.Text
 
-        If frmOptions.ckShowSplash.Item(0).CheckState = 1 Then
+        If frmOptions.ckShowSplash.Item(0).CheckState = System.Windows.Forms.CheckState.Checked Then
             tShowMain = "True"
         Else
             tShowMain = "False"
         End If
-        If frmOptions.ckShowSplash.Item(1).CheckState = 1 Then
+        If frmOptions.ckShowSplash.Item(1).CheckState = System.Windows.Forms.CheckState.Checked Then
             tShowNew = "True"
         Else
             tShowNew = "False"
         End If
-        If frmOptions.ckShowSplash.Item(2).CheckState = 1 Then
-            tShowJudge = "True"
+        If frmOptions.ckShowSplash.Item(2).CheckState = System.Windows.Forms.CheckState.Checked Then
+            tPrintAsOneFile = "True"
         Else
-            tShowJudge = "False"
+            tPrintAsOneFile = "False"
         End If
 
         Dim tmPercent As String
@@ -414,9 +412,9 @@ WARPED:
             tmPercent = "20"
         End If
         ' The text is rounded to a whole number before scaling. For example, "20.6" becomes 21,
-        ' then "0.21" for the worksheet, and tdef_contributions becomes "21" for the case prefs.
+        ' then "0.21" for the worksheet, and tdef_MaintPercent becomes "21" for the case prefs.
         tmPercent = CStr(CInt(tmPercent) / 100)
-        tdef_contributions = CStr(CDbl(tmPercent) * 100)
+        tdef_MaintPercent = CStr(CDbl(tmPercent) * 100)
 
         ' The worksheet gets the fraction form, such as 0.2, and the case prefs get the whole
         ' percent.
@@ -434,15 +432,15 @@ WARPED:
         tDef_SetNLTZ = frmOptions.chkNLTZ.CheckState
         Dim tAttEmail As String = frmOptions.EMAILADDRESS.Text
         tAttEsig = frmOptions.txteSignature.Text
-        ' The schedule type is always saved as 0 from this dialog.
-        Dim ScheduleType As Integer = 0
+        ' Always 0 from this dialog, so SavePrefToF1Book leaves the workbook's Modified flag set.
+        Dim nClearModified As Integer = 0
         ' The same values go to the worksheet and to both preference stores, so a field added here
         ' needs adding to all three calls. Labels are refreshed only after the saves.
-        SavePrefToF1Book(aProcSteps, dCAddress, dCCityState, dCAddress2, dCFax, tphon, tfees, tfees2, tfees3, tMotorCyle,
-                         tSCount,  tAttyname, ScheduleType, tDef_ApplyEnforcement, tDef_SetNLTZ, tAttEmail, tAttEsig)
-        SaveKSPrefToReg(aProcSteps, dCAddress, dCCityState, dCAddress2, dCFax, tphon, tfees, tfees2, tfees3, tMotorCyle, tSCount,
-                        tAttyname, tdef_contributions, tDef_ApplyEnforcement, tDef_SetNLTZ, tAttEmail)
-        SavePrefToReg(tdef_cover, tdef_Details, tdef_SaveasPDFs, tDefDir, tShowMain, tShowNew, tShowJudge, tAttEsig)
+        SavePrefToF1Book(tForWho, dCFirm, dCStAddress, dCAddress2, dCCityState, tphon, tfees, tfees2, tfees3, tMotherLabel,
+                         tFatherLabel,  tAttyname, nClearModified, tDef_ApplyEnforcement, tDef_SetNLTZ, tAttEmail, tAttEsig)
+        SaveKSPrefToReg(tForWho, dCFirm, dCStAddress, dCAddress2, dCCityState, tphon, tfees, tfees2, tfees3, tMotherLabel, tFatherLabel,
+                        tAttyname, tdef_MaintPercent, tDef_ApplyEnforcement, tDef_SetNLTZ, tAttEmail)
+        SavePrefToReg(tdef_Worksheet, tdef_Details, tdef_Cover, tDefDir, tShowMain, tShowNew, tPrintAsOneFile, tAttEsig)
         ReFreshLabels()
     End Sub
 
