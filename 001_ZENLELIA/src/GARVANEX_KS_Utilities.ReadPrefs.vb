@@ -210,11 +210,11 @@ Partial Module GARVANEX_KS_Utilities
 	End Sub
 	
 	''' <summary>
-	''' Returns True only when the chosen file is read and its nCSGU is 1 or 3. Every other outcome
+	''' Returns True only when the chosen file is read and its schedule type is 1 or 3. Every other outcome
 	''' returns False.
 	''' </summary>
 	Public Function GetParentingTimeData(ByRef sMOMPercent As String, ByRef sDADPercent As String) As Boolean
-        Dim nCSGU As Integer
+        Dim nSchedType As Integer
 
         On Error GoTo GetPTFileDataError
 		
@@ -235,10 +235,10 @@ Partial Module GARVANEX_KS_Utilities
 		sFileName = FrmMainWin99.CommonDialog1Open.FileName
 		
 		' GET THE DATA
-		If GetPTDataFromFile(sFileName, sMOMPercent, sDADPercent, nCSGU) Then
+		If GetPTDataFromFile(sFileName, sMOMPercent, sDADPercent, nSchedType) Then
 			' A rejected schedule does not zero the percentages here, unlike the failed read
 			' below.
-			If nCSGU = 1 Or nCSGU = 3 Then
+			If nSchedType = 1 Or nSchedType = 3 Then
 				GetParentingTimeData = True
 			Else
 				MsgBox("The ParentingTime schedule selected is not an hourly schedule." & vbCrLf & "No Import Performed", MsgBoxStyle.Information, "Import NOT performed")
