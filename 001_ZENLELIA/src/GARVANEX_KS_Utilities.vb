@@ -251,7 +251,6 @@ ProcError:
     Public Sub movechild(ByVal iFrom As Short, ByVal iTo As Short) 'MOVE CHILD FIELDS FROM ONE PLACE ON FORM TO ANOTHER
         Writelogitem("     starting movechild2,1")
 
-        Dim bAdd As Object ' used in add_removechildnfromspread
         Dim cBirthdateFrom As String
 
         Dim cFcname As String
@@ -412,8 +411,7 @@ ProcError:
                 FrmMainWin99.CHILD2DAYCAREDADAMT.Text = cFDayCareDad
                 FrmMainWin99.CHILD2DAYCAREMOMAMT.Text = cFDayCareMom
                 Writelogitem("     calling add_removechild2fromspread")
-                bAdd = True
-                Call add_removeChild2FromSpread(bAdd)
+                Call add_removeChild2FromSpread(True)
             Case 3
                 Writelogitem("     to case 3")
                 If IsDate(cBirthdateFrom) Then
@@ -434,8 +432,7 @@ ProcError:
                 FrmMainWin99.CHILD3DAYCAREDADAMT.Text = cFDayCareDad
                 FrmMainWin99.CHILD3DAYCAREMOMAMT.Text = cFDayCareMom
                 Writelogitem("     calling add_removechild3fromspread")
-                bAdd = True
-                Call add_removechild3FromSpread(bAdd)
+                Call add_removechild3FromSpread(True)
             Case 4
                 Writelogitem("     to case 4")
                 If IsDate(cBirthdateFrom) Then
@@ -456,8 +453,7 @@ ProcError:
                 FrmMainWin99.CHILD4DAYCAREDADAMT.Text = cFDayCareDad
                 FrmMainWin99.CHILD4DAYCAREMOMAMT.Text = cFDayCareMom
                 Writelogitem("     calling add_removechild4fromspread")
-                bAdd = True
-                Call add_removechild4FromSpread(bAdd)
+                Call add_removechild4FromSpread(True)
             Case 5
                 Writelogitem("     to case 5")
                 If IsDate(cBirthdateFrom) Then
@@ -478,8 +474,7 @@ ProcError:
                 FrmMainWin99.CHILD5DAYCAREDADAMT.Text = cFDayCareDad
                 FrmMainWin99.CHILD5DAYCAREMOMAMT.Text = cFDayCareMom
                 Writelogitem("     calling add_removechild5fromspread")
-                bAdd = True
-                Call add_removechild5FromSpread(bAdd)
+                Call add_removechild5FromSpread(True)
             Case 6
                 Writelogitem("     to case 6")
                 If IsDate(cBirthdateFrom) Then
@@ -500,8 +495,7 @@ ProcError:
                 FrmMainWin99.CHILD6DAYCAREDADAMT.Text = cFDayCareDad
                 FrmMainWin99.CHILD6DAYCAREMOMAMT.Text = cFDayCareMom
                 Writelogitem("     calling add_removechild6fromspread")
-                bAdd = True
-                Call add_removechild6FromSpread(bAdd)
+                Call add_removechild6FromSpread(True)
         End Select
 
 
