@@ -286,8 +286,7 @@ NoRangeHere:
     Public Function SplitCustody() As Object
         SplitCustody = False
         On Error GoTo WARPED
-        Dim sRESIDENTIAL As String = "RESIDENTIAL"
-        If GetSpecificField(sRESIDENTIAL) = "D" Then SplitCustody = True
+        If GetSpecificField("RESIDENTIAL") = "D" Then SplitCustody = True
 WARPED:
     End Function
 
@@ -494,7 +493,6 @@ WARPED:
         FrmMainWin99.PERIOD.Focus()
     End Sub
     Sub Set3Tabs()
-        Dim tGRESIDNTL As String
 
         FrmMainWin99.MOMOTHCS.TabStop = True
         FrmMainWin99.DADOTHCS.TabStop = True
@@ -510,10 +508,9 @@ WARPED:
 
         'TABS THROUGH FIRST COLUMN
         FrmMainWin99.cmdParenTime.TabStop = True
-        tGRESIDNTL = "RESIDENTIAL"
         ' When RESIDENTIAL is "D", the per-child MK and DK controls get tab stops. Otherwise the
         ' single set does.
-        If GetSpecificField(tGRESIDNTL) = "D" Then
+        If GetSpecificField("RESIDENTIAL") = "D" Then
             FrmMainWin99.MOMMEDINSMK.TabStop = True
             FrmMainWin99.DADMEDINSMK.TabStop = True
             FrmMainWin99.MOMMEDINSDK.TabStop = True
