@@ -202,7 +202,7 @@ Partial Module GARVANEX_KS_Utilities
                                       ByRef nSchedType As Integer) As Boolean
         Dim data As String
         Dim data2 As String
-        Dim splashfile As Short
+        Dim ptfile As Short
         On Error GoTo LoadError
 
         GetPTDataFromFile = False
@@ -216,14 +216,14 @@ Partial Module GARVANEX_KS_Utilities
             sMOMPercent = "0"
             sDADPercent = "0"
             'find the next available file number
-            splashfile = FreeFile()
-            FileOpen(splashfile, fname, OpenMode.Input)
+            ptfile = FreeFile()
+            FileOpen(ptfile, fname, OpenMode.Input)
 
             ' Each pass reads two fields, a name and its value. A file with an odd field count
             ' reads past the end, which jumps to LoadError.
-            Do While Not EOF(splashfile)
-                Input(splashfile, data)
-                Input(splashfile, data2)
+            Do While Not EOF(ptfile)
+                Input(ptfile, data)
+                Input(ptfile, data2)
                 If data = "AVGPERCENTMOM" Then
                     If IsNumeric(data2) Then sMOMPercent = data2
                     ' The early exit needs the other percentage to be nonzero and a schedule type
@@ -247,7 +247,7 @@ Partial Module GARVANEX_KS_Utilities
                 End If
             Loop
 
-            FileClose(splashfile)
+            FileClose(ptfile)
         Else
             writeLogItem("GetPTDataFromFile -- error- file " & fname & " could not be found", False)
             sMOMPercent = "0"
@@ -261,7 +261,7 @@ Partial Module GARVANEX_KS_Utilities
 LoadError:
 
         GetPTDataFromFile = False
-        FileClose(splashfile)
+        FileClose(ptfile)
         writeLogItem("GetPTDataFromFile - error - " & Err().Number & " - " & Err().Description, False)
         sMOMPercent = "0"
         sDADPercent = "0"
