@@ -101,26 +101,25 @@ Partial Module GARVANEX_KS_Utilities
         sMomText = Trim(frmMainWin99.MOTHERLABEL.Text)
         sDadText = Trim(frmMainWin99.FATHERLABEL.Text)
 
-        Dim NowSlot As Object = GetSpecificField("RESIDENTIAL")
-        Dim FormToPopulate As String
+        Dim sResidential As String
 
-        FormToPopulate = NowSlot
+        sResidential = GetSpecificField("RESIDENTIAL")
 
         ' Label 56 is only shown for divided custody.
-        If FormToPopulate = "D" Then
+        If sResidential = "D" Then
             frmMainWin99.label1(CShort(56)).Visible = True
         Else
             frmMainWin99.label1(CShort(56)).Visible = False
         End If
 
         ' Any code other than F, M or D leaves label 13 with its previous text.
-        If FormToPopulate = "F" Then
+        If sResidential = "F" Then
             ' The question names the parent who is not residential. When the father is residential
             ' it asks about the mother's other children, and the reverse.
             frmMainWin99.label1(13).text = "Of how many OTHER children does " + sMomText + " have primary custody?"
-        ElseIf FormToPopulate = "M" Then
+        ElseIf sResidential = "M" Then
             frmMainWin99.label1(13).text = "Of how many OTHER children does " + sDadText + " have primary custody?"
-        ElseIf FormToPopulate = "D" Then
+        ElseIf sResidential = "D" Then
             frmMainWin99.label1(13).text = "Of how many OTHER children does each parent have primary custody?"
         End If
 
