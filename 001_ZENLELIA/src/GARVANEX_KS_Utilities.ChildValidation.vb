@@ -28,8 +28,8 @@ Partial Module GARVANEX_KS_Utilities
         ' ver 1.22
         If CStr(FrmMainWin99.SSTab1.Tag) = "NONE" Or CStr(FrmMainWin99.SSTab1.Tag) = "" Then Exit Sub
         ' ver 2.11 moved from GARVANEX_Utilities
-        Dim victal As String = ""
-        smsgTitle = GARVANEX_Utilities.Get_sFullVersionName(victal)
+        Dim sNULL As String = ""
+        smsgTitle = GARVANEX_Utilities.Get_sFullVersionName(sNULL)
 
         ' Has the user selected a name from SSTAB? & has the current one just been validated?
         ' Find out which child was exchanged
@@ -181,36 +181,36 @@ ErrorHandler:
     ' Automatic Updates Development Project file
     ' ver 2.27.10 - moved here to avoid using OptionsWin menu & prompting for version to set as
     Public Sub SetPrefsFromOlderVersion(ByVal sCurrentVersion As String)
-        Dim sOldVal As String
-        Dim sNewVal As String
+        Dim sWorksheet As String
+        Dim sDetails As String
         Dim sCurrVerPrefix As String
         Dim sCurrVerSuffix As String
         Dim sPrevVerSuffix As String
-        Dim oPriorVersionSuffix As Integer
-        Dim sPath_KS_Db As String
-        Dim dEmancipationAge As String
-        Dim iRapidPrint As Integer
-        Dim sRapidPrint As String
-        Dim bWarningOn As String
-        Dim bAutoMaxAmtCP As String
-        Dim bSSSNoVerify As String
-        Dim bNoODSspprt As String
-        Dim bUseHiLimits As Integer
-        Dim sSuppDebtHi As String
-        Dim sSuppDebtLo As String
-        Dim bUsePreTax As String
-        Dim bNoJailflg As String
-        Dim sPath_Bad_Case_Directory As String
-        Dim sPath_Web_Calc_Service As String
-        Dim bAutomaticUpdates As Integer
-        Dim sLastUpdateCheck As String
-        Dim bAllowEditingPreviousCaseNames As String
-        Dim bInJobSearchInfo As String
-        Dim bChild1Over19Sel As String
-        Dim bChild2Over19Sel As String
-        Dim bChild3Over19Sel As String
-        Dim bChild4Over19Sel As String
-        Dim bChild5Over19Sel As String
+        Dim iPrevVerSuffix As Integer
+        Dim sAttorneyName As String
+        Dim sMaxFee As String
+        Dim iClearModified As Integer
+        Dim sMaintPercent As String
+        Dim sDollarAmount As String
+        Dim sCityState As String
+        Dim sPhone As String
+        Dim sMotherLabel As String
+        Dim iApplyEnforcement As Integer
+        Dim sStreetAddress As String
+        Dim sAddress2 As String
+        Dim sFirmName As String
+        Dim sPercentage As String
+        Dim sPrepareFor As String
+        Dim sEmailAddress As String
+        Dim iApplyNLTZ As Integer
+        Dim sMaintUseJoco As String
+        Dim sFatherLabel As String
+        Dim sCover As String
+        Dim sDefDir As String
+        Dim sShowSplash As String
+        Dim sApplySettings As String
+        Dim sPrintAsOneFile As String
+        Dim sESignature As String
 
         '1. Separate the passed Version Number into a sCurrVerPrefix and sCurrVerSuffix
         '   The current version (pre-change) is sCurrentVersion
@@ -221,9 +221,9 @@ ErrorHandler:
         sCurrVerSuffix = Right(sCurrentVersion, 2)
         ' CInt throws on a non-numeric suffix, and this Sub has no handler, so the error goes to
         ' the caller.
-        oPriorVersionSuffix = CInt(sCurrVerSuffix) - 1
+        iPrevVerSuffix = CInt(sCurrVerSuffix) - 1
 
-        sPrevVerSuffix = CStr(oPriorVersionSuffix)
+        sPrevVerSuffix = CStr(iPrevVerSuffix)
         'If the suffix has a length of 1, add leading zero to make a 2 digit value again
         If Len(sPrevVerSuffix) = 1 Then
             sPrevVerSuffix = "0" & sPrevVerSuffix
@@ -231,32 +231,32 @@ ErrorHandler:
 
         '2. Read in current KS's Prefs from previous version (sCurrVerPrefix & sPrevVerSuffix)
         '   and save as appropriate variables
-        getKSPrefs(sCurrVerPrefix & sPrevVerSuffix, sPath_Bad_Case_Directory, bUsePreTax, _
-                sSuppDebtHi, sSuppDebtLo, bAutoMaxAmtCP, bSSSNoVerify, bWarningOn, _
-                dEmancipationAge, bNoJailflg, bNoODSspprt, bAllowEditingPreviousCaseNames, _
-                sPath_KS_Db, sRapidPrint, bUseHiLimits, bAutomaticUpdates, _
-                sPath_Web_Calc_Service, sLastUpdateCheck)
+        getKSPrefs(sCurrVerPrefix & sPrevVerSuffix, sPrepareFor, sFirmName, _
+                sStreetAddress, sAddress2, sCityState, sPhone, sDollarAmount, _
+                sMaxFee, sPercentage, sMotherLabel, sFatherLabel, _
+                sAttorneyName, sMaintPercent, iApplyEnforcement, iApplyNLTZ, _
+                sEmailAddress, sMaintUseJoco)
 
         ' Both reads use the previous version's key. The three saves that follow write to the
         ' current version.
-        getprefFromReg(sCurrVerPrefix & sPrevVerSuffix, sOldVal, sNewVal, bInJobSearchInfo, bChild1Over19Sel, bChild2Over19Sel, bChild3Over19Sel, _
-             bChild4Over19Sel, bChild5Over19Sel)
+        getprefFromReg(sCurrVerPrefix & sPrevVerSuffix, sWorksheet, sDetails, sCover, sDefDir, sShowSplash, sApplySettings, _
+             sPrintAsOneFile, sESignature)
 
         '3. Save prefs to new (current) version
         '  a. Save previous version's prefs to F1 (clear F1 upon save = true, false for preserving)
-        iRapidPrint = 0
-        SavePrefToF1Book(sPath_Bad_Case_Directory, bUsePreTax, sSuppDebtHi, _
-            sSuppDebtLo, bAutoMaxAmtCP, bSSSNoVerify, bWarningOn, _
-            dEmancipationAge, bNoJailflg, bNoODSspprt, bAllowEditingPreviousCaseNames, sPath_KS_Db, _
-            iRapidPrint, bUseHiLimits, bAutomaticUpdates, sPath_Web_Calc_Service, "")
+        iClearModified = 0
+        SavePrefToF1Book(sPrepareFor, sFirmName, sStreetAddress, _
+            sAddress2, sCityState, sPhone, sDollarAmount, _
+            sMaxFee, sPercentage, sMotherLabel, sFatherLabel, sAttorneyName, _
+            iClearModified, iApplyEnforcement, iApplyNLTZ, sEmailAddress, "")
         'b. Save previous version's prefs to registry
-        SaveKSPrefToReg(sPath_Bad_Case_Directory, bUsePreTax, sSuppDebtHi, sSuppDebtLo, _
-            bAutoMaxAmtCP, bSSSNoVerify, bWarningOn, dEmancipationAge, bNoJailflg, bNoODSspprt, bAllowEditingPreviousCaseNames, sPath_KS_Db, _
-            sRapidPrint, bUseHiLimits, bAutomaticUpdates, sPath_Web_Calc_Service)
+        SaveKSPrefToReg(sPrepareFor, sFirmName, sStreetAddress, sAddress2, _
+            sCityState, sPhone, sDollarAmount, sMaxFee, sPercentage, sMotherLabel, sFatherLabel, sAttorneyName, _
+            sMaintPercent, iApplyEnforcement, iApplyNLTZ, sEmailAddress)
         'c. Save previous version's prefs to registry
-        SavePrefToReg(sOldVal, sNewVal, bInJobSearchInfo, _
-                               bChild1Over19Sel, bChild2Over19Sel, bChild3Over19Sel, bChild4Over19Sel, _
-                               bChild5Over19Sel)
+        SavePrefToReg(sWorksheet, sDetails, sCover, _
+                               sDefDir, sShowSplash, sApplySettings, sPrintAsOneFile, _
+                               sESignature)
     End Sub
 
     ''' <summary>
@@ -264,81 +264,81 @@ ErrorHandler:
     ''' single amount changes.
     ''' </summary>
     Public Sub UpdateTotalChildCareCostLabels()
-        Dim lDaycare As Double
-        Dim lAfterschoolcare As Double
-        Dim curChild1Daycare As Double
-        Dim curChild2Daycare As Double
-        Dim curChild3Daycare As Double
-        Dim curChild4Daycare As Double
-        Dim curChild5Daycare As Double
-        Dim curChild6Daycare As Double
-        Dim curChild1Aftschool As Double
-        Dim curChild2Aftschool As Double
-        Dim curChild3Aftschool As Double
-        Dim curChild4Aftschool As Double
-        Dim curChild5Aftschool As Double
-        Dim curChild6Aftschool As Double
+        Dim lDadDaycare As Double
+        Dim lMomDaycare As Double
+        Dim curChild1DadDaycare As Double
+        Dim curChild2DadDaycare As Double
+        Dim curChild3DadDaycare As Double
+        Dim curChild4DadDaycare As Double
+        Dim curChild5DadDaycare As Double
+        Dim curChild6DadDaycare As Double
+        Dim curChild1MomDaycare As Double
+        Dim curChild2MomDaycare As Double
+        Dim curChild3MomDaycare As Double
+        Dim curChild4MomDaycare As Double
+        Dim curChild5MomDaycare As Double
+        Dim curChild6MomDaycare As Double
 
-        curChild1Daycare = 0
-        curChild2Daycare = 0
-        curChild3Daycare = 0
-        curChild4Daycare = 0
-        curChild5Daycare = 0
-        curChild6Daycare = 0
-        curChild1Aftschool = 0
-        curChild2Aftschool = 0
-        curChild3Aftschool = 0
-        curChild4Aftschool = 0
-        curChild5Aftschool = 0
-        curChild6Aftschool = 0
+        curChild1DadDaycare = 0
+        curChild2DadDaycare = 0
+        curChild3DadDaycare = 0
+        curChild4DadDaycare = 0
+        curChild5DadDaycare = 0
+        curChild6DadDaycare = 0
+        curChild1MomDaycare = 0
+        curChild2MomDaycare = 0
+        curChild3MomDaycare = 0
+        curChild4MomDaycare = 0
+        curChild5MomDaycare = 0
+        curChild6MomDaycare = 0
 
         ' A blank or non-numeric amount counts as 0, so one bad field never stops the total from
         ' being shown.
         If IsNumeric(FrmMainWin99.CHILD1DAYCAREDADAMT.TextDisplay) Then
-            curChild1Daycare = CDbl(FrmMainWin99.CHILD1DAYCAREDADAMT.TextDisplay)
+            curChild1DadDaycare = CDbl(FrmMainWin99.CHILD1DAYCAREDADAMT.TextDisplay)
         End If
         If IsNumeric(FrmMainWin99.CHILD2DAYCAREDADAMT.TextDisplay) Then
-            curChild2Daycare = CDbl(FrmMainWin99.CHILD2DAYCAREDADAMT.TextDisplay)
+            curChild2DadDaycare = CDbl(FrmMainWin99.CHILD2DAYCAREDADAMT.TextDisplay)
         End If
         If IsNumeric(FrmMainWin99.CHILD3DAYCAREDADAMT.TextDisplay) Then
-            curChild3Daycare = CDbl(FrmMainWin99.CHILD3DAYCAREDADAMT.TextDisplay)
+            curChild3DadDaycare = CDbl(FrmMainWin99.CHILD3DAYCAREDADAMT.TextDisplay)
         End If
         If IsNumeric(FrmMainWin99.CHILD4DAYCAREDADAMT.TextDisplay) Then
-            curChild4Daycare = CDbl(FrmMainWin99.CHILD4DAYCAREDADAMT.TextDisplay)
+            curChild4DadDaycare = CDbl(FrmMainWin99.CHILD4DAYCAREDADAMT.TextDisplay)
         End If
         If IsNumeric(FrmMainWin99.CHILD5DAYCAREDADAMT.TextDisplay) Then
-            curChild5Daycare = CDbl(FrmMainWin99.CHILD5DAYCAREDADAMT.TextDisplay)
+            curChild5DadDaycare = CDbl(FrmMainWin99.CHILD5DAYCAREDADAMT.TextDisplay)
         End If
         If IsNumeric(FrmMainWin99.CHILD6DAYCAREDADAMT.TextDisplay) Then
-            curChild6Daycare = CDbl(FrmMainWin99.CHILD6DAYCAREDADAMT.TextDisplay)
+            curChild6DadDaycare = CDbl(FrmMainWin99.CHILD6DAYCAREDADAMT.TextDisplay)
         End If
-        ' The "Aftschool" values are read from the DAYCAREMOMAMT fields. Their total goes to
-        ' Label36(5), and the DAYCAREDADAMT total goes to Label36(6).
+        ' The DAYCAREMOMAMT total goes to Label36(5), and the DAYCAREDADAMT total goes to
+        ' Label36(6).
         If IsNumeric(FrmMainWin99.CHILD1DAYCAREMOMAMT.TextDisplay) Then
-            curChild1Aftschool = CDbl(FrmMainWin99.CHILD1DAYCAREMOMAMT.TextDisplay)
+            curChild1MomDaycare = CDbl(FrmMainWin99.CHILD1DAYCAREMOMAMT.TextDisplay)
         End If
         If IsNumeric(FrmMainWin99.CHILD2DAYCAREMOMAMT.TextDisplay) Then
-            curChild2Aftschool = CDbl(FrmMainWin99.CHILD2DAYCAREMOMAMT.TextDisplay)
+            curChild2MomDaycare = CDbl(FrmMainWin99.CHILD2DAYCAREMOMAMT.TextDisplay)
         End If
         If IsNumeric(FrmMainWin99.CHILD3DAYCAREMOMAMT.TextDisplay) Then
-            curChild3Aftschool = CDbl(FrmMainWin99.CHILD3DAYCAREMOMAMT.TextDisplay)
+            curChild3MomDaycare = CDbl(FrmMainWin99.CHILD3DAYCAREMOMAMT.TextDisplay)
         End If
         If IsNumeric(FrmMainWin99.CHILD4DAYCAREMOMAMT.TextDisplay) Then
-            curChild4Aftschool = CDbl(FrmMainWin99.CHILD4DAYCAREMOMAMT.TextDisplay)
+            curChild4MomDaycare = CDbl(FrmMainWin99.CHILD4DAYCAREMOMAMT.TextDisplay)
         End If
         If IsNumeric(FrmMainWin99.CHILD5DAYCAREMOMAMT.TextDisplay) Then
-            curChild5Aftschool = CDbl(FrmMainWin99.CHILD5DAYCAREMOMAMT.TextDisplay)
+            curChild5MomDaycare = CDbl(FrmMainWin99.CHILD5DAYCAREMOMAMT.TextDisplay)
         End If
         If IsNumeric(FrmMainWin99.CHILD6DAYCAREMOMAMT.TextDisplay) Then
-            curChild6Aftschool = CDbl(FrmMainWin99.CHILD6DAYCAREMOMAMT.TextDisplay)
+            curChild6MomDaycare = CDbl(FrmMainWin99.CHILD6DAYCAREMOMAMT.TextDisplay)
         End If
-        lDaycare = curChild1Daycare + curChild2Daycare + curChild3Daycare + curChild4Daycare + curChild5Daycare + curChild6Daycare
-        lAfterschoolcare = curChild1Aftschool + curChild2Aftschool + curChild3Aftschool + curChild4Aftschool + curChild5Aftschool + curChild6Aftschool
+        lDadDaycare = curChild1DadDaycare + curChild2DadDaycare + curChild3DadDaycare + curChild4DadDaycare + curChild5DadDaycare + curChild6DadDaycare
+        lMomDaycare = curChild1MomDaycare + curChild2MomDaycare + curChild3MomDaycare + curChild4MomDaycare + curChild5MomDaycare + curChild6MomDaycare
 
         ' "#0.00" always shows two decimals and at least one integer digit. For example, 1234.5
         ' shows as "1234.50" and 0 shows as "0.00".
-        FrmMainWin99.Label36(6).Text = VB6.Format(lDaycare, "#0.00")
-        FrmMainWin99.Label36(5).Text = VB6.Format(lAfterschoolcare, "#0.00")
+        FrmMainWin99.Label36(6).Text = VB6.Format(lDadDaycare, "#0.00")
+        FrmMainWin99.Label36(5).Text = VB6.Format(lMomDaycare, "#0.00")
     End Sub
 
     ' Does not affect checkboxes
