@@ -9,9 +9,9 @@ Partial Module GARVANEX_KS_Utilities
         Dim bChild6MomAmt As Boolean, bChild5MomAmt As Boolean, bChild4MomAmt As Boolean, bChild3MomAmt As Boolean, bChild2MomAmt As Boolean, bChild1MomAmt As Boolean
         Dim bSSDI As Boolean, bSSDIMK As Boolean, bSSDIDK As Boolean, bMaintDate As Boolean, bMaintRule As Boolean, bOthDadMaintDate As Boolean, bOthDadMainRule As Boolean, bOthMomMaintDate As Boolean, bOthMomMainRule As Boolean
         Dim sDefFileLoc As String
-        Dim sToken As String = "", sCrypt As String = "", sWriteCrypt As String, sNewCrypt As String
+        Dim sToken As String = "", sValue As String = "", sOldEncryptKey As String, sNewEncryptKey As String
         Dim lDefRfFileNum As Integer, lDefWrFileNum As Integer, sTypeMajor As String
-        Dim vMaintVersion As String, lServVersion As Integer
+        Dim vMRPos As String, lServVersion As Integer
         Dim vServMR As String
         Dim bEncrypt As Boolean
 
@@ -50,7 +50,7 @@ Partial Module GARVANEX_KS_Utilities
         FileOpen(lDefRfFileNum, sSaveVersion, OpenMode.Input)
 
         Input(lDefRfFileNum, sToken)
-        Input(lDefRfFileNum, sCrypt)
+        Input(lDefRfFileNum, sValue)
 
         ' A plaintext first token of "version" marks an unencrypted file; anything else is taken
         ' to be encoded and is decoded with the fixed key.
@@ -60,12 +60,12 @@ Partial Module GARVANEX_KS_Utilities
             bEncrypt = True
             sReadTxt = sToken
             sToken = Encrypt(sReadTxt, "ENCRYPTION_KEY_PLACEHOLDER", False)
-            sReadTxt = sCrypt
-            sCrypt = Encrypt(sReadTxt, "ENCRYPTION_KEY_PLACEHOLDER", False)
+            sReadTxt = sValue
+            sValue = Encrypt(sReadTxt, "ENCRYPTION_KEY_PLACEHOLDER", False)
 
             ' The body of an encrypted file is keyed by the fixed key joined to the decoded header
             ' version text, so every later pair must be read with this key, not the fixed one.
-            sWriteCrypt = "ENCRYPTION_KEY_PLACEHOLDER" & sCrypt
+            sOldEncryptKey = "ENCRYPTION_KEY_PLACEHOLDER" & sValue
 
         End If
 
@@ -73,10 +73,10 @@ Partial Module GARVANEX_KS_Utilities
             ' Header text is expected as the major, then "MR" and the maintenance release, e.g.
             ' "33.2.1 - MR5": major "33", "MR" found at 10, Right(12 - 11) gives "5". Without "MR"
             ' the release counts as 0.
-            sTypeMajor = Left(sCrypt, 2)
-            vMaintVersion = InStr(1, sCrypt, "MR", CompareMethod.Text)
-            If vMaintVersion > 0 Then
-                vServMR = Right(sCrypt, Len(sCrypt) - (vMaintVersion + 1))
+            sTypeMajor = Left(sValue, 2)
+            vMRPos = InStr(1, sValue, "MR", CompareMethod.Text)
+            If vMRPos > 0 Then
+                vServMR = Right(sValue, Len(sValue) - (vMRPos + 1))
                 ' A non-numeric maintenance release ends the update before Default.ks8 is
                 ' rewritten, yet the update flag is still cleared at DefFileDone.
                 If Not IsNumeric(vServMR) Then
@@ -122,7 +122,7 @@ Partial Module GARVANEX_KS_Utilities
                 bChild6MomAmt = False
                     While Not EOF(lDefRfFileNum)
                         Input(lDefRfFileNum, sToken)
-                        Input(lDefRfFileNum, sCrypt)
+                        Input(lDefRfFileNum, sValue)
                         ' These daycare tokens are obsolete and are dropped by not copying them;
                         ' every other pair is copied through unchanged.
                         If sToken = "DADDAYCOSTS" Or sToken = "DADDAYCOSTSMK" Or sToken = "DADDAYCOSTSDK" Or sToken = "MOMDAYCOSTS" Or sToken = "MOMDAYCOSTSMK" Or sToken = "MOMDAYCOSTSDK" Or sToken = "CHILD6DAYCARE" Or sToken = "CHILD5DAYCARE" Or sToken = "CHILD4DAYCARE" Or sToken = "CHILD3DAYCARE" Or sToken = "CHILD2DAYCARE" Or sToken = "CHILD1DAYCARE" Then
@@ -139,7 +139,7 @@ Partial Module GARVANEX_KS_Utilities
                             If sToken = "CHILD3DAYCAREDADAMT" Then bChild3DadAmt = True
                             If sToken = "CHILD2DAYCAREDADAMT" Then bChild2DadAmt = True
                             If sToken = "CHILD1DAYCAREDADAMT" Then bChild1DadAmt = True
-                            WriteLine(lDefWrFileNum, sToken, sCrypt)
+                            WriteLine(lDefWrFileNum, sToken, sValue)
 
                         End If
                     End While
@@ -172,19 +172,19 @@ Partial Module GARVANEX_KS_Utilities
             FileOpen(lDefWrFileNum, sSaveDefFile, OpenMode.Output, OpenAccess.Write)
             ' The stamp format is Major.Minor.Revision - MR followed by the CurMaintRel setting,
             ' e.g. "35.0.2 - MR3"; "Unknown" is used when that setting is missing.
-            sCrypt = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision & " - MR" & EVTADOREgSettings.GetBSSetting(GARVANEX_Utilities.Get_sVersion(), "Preferences", "CurMaintRel", "Unknown")
+            sValue = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision & " - MR" & EVTADOREgSettings.GetBSSetting(GARVANEX_Utilities.Get_sVersion(), "Preferences", "CurMaintRel", "Unknown")
 
             If bEncrypt Then
                 sReadTxt = sToken
                 sToken = Encrypt(sReadTxt, "ENCRYPTION_KEY_PLACEHOLDER", True)
-                ' Built from the new plaintext stamp before sCrypt is encrypted on the lines
+                ' Built from the new plaintext stamp before sValue is encrypted on the lines
                 ' below; building it afterwards would key the body with ciphertext, and the body
                 ' could no longer be read back through its header.
-                sNewCrypt = "ENCRYPTION_KEY_PLACEHOLDER" & sCrypt
-                sReadTxt = sCrypt
-                sCrypt = Encrypt(sReadTxt, "ENCRYPTION_KEY_PLACEHOLDER", True)
+                sNewEncryptKey = "ENCRYPTION_KEY_PLACEHOLDER" & sValue
+                sReadTxt = sValue
+                sValue = Encrypt(sReadTxt, "ENCRYPTION_KEY_PLACEHOLDER", True)
             End If
-            WriteLine(lDefWrFileNum, sToken, sCrypt)
+            WriteLine(lDefWrFileNum, sToken, sValue)
 
             bSSDI = False
             bSSDIMK = False
@@ -198,18 +198,18 @@ Partial Module GARVANEX_KS_Utilities
 
             While Not EOF(lDefRfFileNum)
                 Input(lDefRfFileNum, sToken)
-                Input(lDefRfFileNum, sCrypt)
+                Input(lDefRfFileNum, sValue)
 
                 ' Each pair is decoded with the old body key and re-encoded with the new one at
                 ' the end of the loop, because the new version stamp changes the body key even
                 ' when the pair itself is unchanged.
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sWriteCrypt, False)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sWriteCrypt, False)
+                    sToken = Encrypt(sReadTxt, sOldEncryptKey, False)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sOldEncryptKey, False)
                 End If
-                Console.Write(sToken & " = " & sCrypt & vbCrLf)
+                Console.Write(sToken & " = " & sValue & vbCrLf)
 
                 If sToken = "SSDI" Then bSSDI = True
                 If sToken = "SSDIMK" Then bSSDIMK = True
@@ -225,11 +225,11 @@ Partial Module GARVANEX_KS_Utilities
                 If sToken = "COURTNAME" Then Console.Write("Got to Courtname" & vbCrLf)
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End While
             FileClose(lDefRfFileNum)
 
@@ -238,103 +238,103 @@ Partial Module GARVANEX_KS_Utilities
             ' key as the copied pairs.
             If Not bSSDI Then
                 sToken = "SSDI"
-                sCrypt = "0"
+                sValue = "0"
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End If
 
             If Not bSSDIMK Then
                 sToken = "SSDIMK"
-                sCrypt = "0"
+                sValue = "0"
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End If
             If Not bSSDIDK Then
                 sToken = "SSDIDK"
-                sCrypt = "0"
+                sValue = "0"
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End If
             If Not bMaintDate Then
                 sToken = "MAINTDATE"
-                sCrypt = "Y"
+                sValue = "Y"
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End If
             If Not bMaintRule Then
                 sToken = "MAINTRULE"
-                sCrypt = "0"
+                sValue = "0"
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End If
             If Not bOthDadMaintDate Then
                 sToken = "OTHMAINTDATEDAD"
-                sCrypt = "Y"
+                sValue = "Y"
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End If
             If Not bOthDadMainRule Then
                 sToken = "OTHMAINTRULEDAD"
-                sCrypt = "0"
+                sValue = "0"
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End If
             If Not bOthMomMaintDate Then
                 sToken = "OTHMAINTDATEMOM"
-                sCrypt = "Y"
+                sValue = "Y"
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End If
             If Not bOthMomMainRule Then
                 sToken = "OTHMAINTRULEMOM"
-                sCrypt = "0"
+                sValue = "0"
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End If
 
             FileClose(lDefWrFileNum)
@@ -346,32 +346,32 @@ Partial Module GARVANEX_KS_Utilities
             '  need to change type statement in file for move from 34 to 35
             lDefWrFileNum = FreeFile()
             FileOpen(lDefWrFileNum, sSaveDefFile, OpenMode.Output, OpenAccess.Write)
-            sCrypt = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision & " - MR" & EVTADOREgSettings.GetBSSetting(GARVANEX_Utilities.Get_sVersion(), "Preferences", "CurMaintRel", "Unknown")
+            sValue = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision & " - MR" & EVTADOREgSettings.GetBSSetting(GARVANEX_Utilities.Get_sVersion(), "Preferences", "CurMaintRel", "Unknown")
             If bEncrypt Then
                 sReadTxt = sToken
                 sToken = Encrypt(sReadTxt, "ENCRYPTION_KEY_PLACEHOLDER", True)
-                sNewCrypt = "ENCRYPTION_KEY_PLACEHOLDER" & sCrypt
-                sReadTxt = sCrypt
-                sCrypt = Encrypt(sReadTxt, "ENCRYPTION_KEY_PLACEHOLDER", True)
+                sNewEncryptKey = "ENCRYPTION_KEY_PLACEHOLDER" & sValue
+                sReadTxt = sValue
+                sValue = Encrypt(sReadTxt, "ENCRYPTION_KEY_PLACEHOLDER", True)
             End If
-            WriteLine(lDefWrFileNum, sToken, sCrypt)
+            WriteLine(lDefWrFileNum, sToken, sValue)
             While Not EOF(lDefRfFileNum)
                 Input(lDefRfFileNum, sToken)
-                Input(lDefRfFileNum, sCrypt)
+                Input(lDefRfFileNum, sValue)
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sWriteCrypt, False)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sWriteCrypt, False)
+                    sToken = Encrypt(sReadTxt, sOldEncryptKey, False)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sOldEncryptKey, False)
                 End If
-                Console.Write(sToken & " = " & sCrypt & vbCrLf)
+                Console.Write(sToken & " = " & sValue & vbCrLf)
                 If bEncrypt Then
                     sReadTxt = sToken
-                    sToken = Encrypt(sReadTxt, sNewCrypt, True)
-                    sReadTxt = sCrypt
-                    sCrypt = Encrypt(sReadTxt, sNewCrypt, True)
+                    sToken = Encrypt(sReadTxt, sNewEncryptKey, True)
+                    sReadTxt = sValue
+                    sValue = Encrypt(sReadTxt, sNewEncryptKey, True)
                 End If
-                WriteLine(lDefWrFileNum, sToken, sCrypt)
+                WriteLine(lDefWrFileNum, sToken, sValue)
             End While
             FileClose(lDefRfFileNum)
             FileClose(lDefWrFileNum)
