@@ -383,17 +383,15 @@ errorhandler:
                 sfield = "CHILD" & x & "CLAIMEDBY"
                 svalue = ""
                 ResetFieldInF1Book(sfield, svalue, False)
-                svalue = "CHILD" & x & "PAST18"
-                ' Here svalue holds the field name and sfield holds the value. The argument order
-                ' to ResetFieldInF1Book is still name, then value.
-                sfield = ""
-                ResetFieldInF1Book(svalue, sfield, False)
+                sfield = "CHILD" & x & "PAST18"
+                svalue = ""
+                ResetFieldInF1Book(sfield, svalue, False)
                 sfield = "CHILD" & x & "DAYCAREMOMAMT"
                 svalue = "0"
                 ResetFieldInF1Book(sfield, svalue, False)
-                svalue = "CHILD" & x & "DAYCAREDADAMT"
-                sfield = "0"
-                ResetFieldInF1Book(svalue, sfield, False)
+                sfield = "CHILD" & x & "DAYCAREDADAMT"
+                svalue = "0"
+                ResetFieldInF1Book(sfield, svalue, False)
                 sfield = "CHILD" & x & "CUSTODIAN"
                 svalue = "2"
                 ResetFieldInF1Book(sfield, svalue, False)
