@@ -234,7 +234,7 @@ bail:
         Dim app_name As String
 
 
-        On Error GoTo taxes_on
+        On Error GoTo bail
         app_name = Get_sVersion()
 
         ' GetSetting returns "YES" when the key does not exist yet, so a new install counts as
@@ -252,7 +252,7 @@ bail:
         End If
         Exit Sub
 
-taxes_on:
+bail:
         ' The flag is set to NO even after an error, so the what's-new step is not retried on
         ' every start.
         SaveSetting(app_name, "Preferences", "FirstUse", "NO")
