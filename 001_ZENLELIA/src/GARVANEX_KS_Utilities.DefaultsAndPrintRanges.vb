@@ -166,7 +166,6 @@ RestoreDefaults:
         ' VIEWDATA
         ' VIEWTAXADJUSTSHARED
         ' TAXTABLE
-        Dim tProperPrintRangeSet As PRINTRANGEDEF = tDefNamesToInclude
 
         ' If a DefinedName lookup raises an error, its assignment is skipped and the loop goes on
         ' to the next flag.
