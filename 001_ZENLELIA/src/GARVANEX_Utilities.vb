@@ -59,7 +59,7 @@ Partial Module GARVANEX_Utilities
             .SetActiveCell(.MinRow, .MinCol)
 
             ' "None" means no zoom has been saved for this view.
-            Our_Value = CStr(GetSetting(sVersion, "Preferences", ViewName & "Scale", "None"))
+            Our_Value = GetSetting(sVersion, "Preferences", ViewName & "Scale", "None")
 
             If Our_Value = "None" Then
                 ' The columns from MinCol to MaxCol are fitted to the window when no zoom is
@@ -116,7 +116,7 @@ Err_:
             .SetActiveCell(.MinRow, .MinCol)
             .ShowActiveCell()
             .SetSelection(.MinRow, .MinCol, .MinRow, .MinCol)
-            Our_Value = CStr(GetSetting(sVersion, "Preferences", "Page1Scale", "None"))
+            Our_Value = GetSetting(sVersion, "Preferences", "Page1Scale", "None")
             If Our_Value = "None" Then
                 Call SetViewInF1Book1(.MinCol, .MaxCol)
                 Our_Value = CStr(.ViewScale)
@@ -162,7 +162,7 @@ Err_:
             .SetActiveCell(.MinRow, .MinCol)
             .ShowActiveCell()
             .SetSelection(.MinRow, .MinCol, .MinRow, .MinCol)
-            Our_Value = CStr(GetSetting(sVersion, "Preferences", "Page2Scale", "None"))
+            Our_Value = GetSetting(sVersion, "Preferences", "Page2Scale", "None")
             If Our_Value = "None" Then
                 Call SetViewInF1Book1(.MinCol, .MaxCol)
                 Our_Value = CStr(.ViewScale)
@@ -208,7 +208,7 @@ Err_:
             .SetActiveCell(.MinRow, .MinCol)
             .ShowActiveCell()
             .SetSelection(.MinRow, .MinCol, .MinRow, .MinCol)
-            Our_Value = CStr(GetSetting(sVersion, "Preferences", "TaxAdjScale", "None"))
+            Our_Value = GetSetting(sVersion, "Preferences", "TaxAdjScale", "None")
             If Our_Value = "None" Then
                 Call SetViewInF1Book1(.MinCol, .MaxCol)
                 Our_Value = CStr(.ViewScale)
@@ -255,7 +255,7 @@ Err_:
             .SetActiveCell(.MinRow, .MinCol)
             .ShowActiveCell()
             .SetSelection(.MinRow, .MinCol, .MinRow, .MinCol)
-            Our_Value = CStr(GetSetting(sVersion, "Preferences", "TaxDetailScale", "None"))
+            Our_Value = GetSetting(sVersion, "Preferences", "TaxDetailScale", "None")
             If Our_Value = "None" Then
                 Call SetViewInF1Book1(.MinCol, .MaxCol)
                 Our_Value = CStr(.ViewScale)
@@ -302,7 +302,7 @@ Err_:
             .SetActiveCell(.MinRow, .MinCol)
             .ShowActiveCell()
             .SetSelection(.MinRow, .MinCol, .MinRow, .MinCol)
-            Our_Value = CStr(GetSetting(sVersion, "Preferences", "SummaryScale", "None"))
+            Our_Value = GetSetting(sVersion, "Preferences", "SummaryScale", "None")
             If Our_Value = "None" Then
                 Call SetViewInF1Book1(.MinCol, .MaxCol)
                 Our_Value = CStr(.ViewScale)
@@ -349,7 +349,7 @@ Err_:
             .SetActiveCell(.MinRow, .MinCol)
             .ShowActiveCell()
             .SetSelection(.MinRow, .MinCol, .MinRow, .MinCol)
-            Our_Value = CStr(GetSetting(sVersion, "Preferences", "CoverScale", "None"))
+            Our_Value = GetSetting(sVersion, "Preferences", "CoverScale", "None")
             If Our_Value = "None" Then
                 Call SetViewInF1Book1(.MinCol, .MaxCol)
                 Our_Value = CStr(.ViewScale)
