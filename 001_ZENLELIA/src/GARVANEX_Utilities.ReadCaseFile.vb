@@ -16,7 +16,7 @@ Partial Module GARVANEX_Utilities
 		Dim sFieldname As String = ""
 		Dim sFieldValue As String = ""
 		Dim bProtected, bHidden As Boolean
-		Dim EncryptedInfo As String
+		Dim sRecordKey As String
         Dim Col, Row As Long
 		Dim bOKtoSave As Boolean
 		Dim lError As Long
@@ -51,7 +51,7 @@ Partial Module GARVANEX_Utilities
 			sFieldname = (Encrypt((sFieldname), (CIENCRPWD), (False)))
 			' Every later pair is decoded with this key: the constant followed by the first
 			' decoded value. If the first value is wrong, every later field comes out scrambled.
-			EncryptedInfo = CIENCRPWD & sFieldValue 
+			sRecordKey = CIENCRPWD & sFieldValue 
 		End If
 
         ' Get_sVersion gives e.g. "KS24", whose first two letters match gcKANSAS. Combo codes such
@@ -85,8 +85,8 @@ Partial Module GARVANEX_Utilities
             If bFileHasEnodedInfo = True Then
                 Input(fnum, sFieldname)
                 Input(fnum, sFieldValue)
-                sFieldname = (Encrypt((sFieldname), EncryptedInfo, (False)))
-                sFieldValue = (Encrypt((sFieldValue), EncryptedInfo, (False)))
+                sFieldname = (Encrypt((sFieldname), sRecordKey, (False)))
+                sFieldValue = (Encrypt((sFieldValue), sRecordKey, (False)))
             Else
                 Input(fnum, sFieldname)
                 Input(fnum, sFieldValue)
@@ -313,7 +313,7 @@ LABEL_NOT_FOUND:
 	Public Function Get_sFullVersionName(Optional ByRef STVersion As String = "") 'UPGRADE_WARNING: Couldn't resolve default property of object Get_sFullVersionName. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		Dim verToTest As String
 		If STVersion = "" Then
-            verToTest = CStr(gsVersion)
+            verToTest = gsVersion
 		Else
 			verToTest = STVersion
 		End If
