@@ -16,20 +16,20 @@ Partial Module GARVANEX_Utilities
 
         Dim lResult, n, MyResult As Object
         Dim dlgResult As DialogResult
-        Dim errmsg As Object
+        Dim errnum As Object
         Dim msg As Object
         Dim sFullVersionName As String
         Dim sversion2, sfooter, sheader As String
         Dim Start As Date
         Dim Finish As Date
         Dim TotalTime As Long
-        Dim sClass As String
+        Dim sRecordKey As String
         Dim sCellName As String
         Dim filen As Short
         Dim filen2 As String
-        Dim cell As Object
+        Dim nCount As Object
         Dim sVersion As String
-        Dim lockflag, Lockstatus As Boolean
+        Dim hiddenflag, Lockstatus As Boolean
         Dim scellcont As String
         Dim SaveDlg As New SaveFileDialog
         Dim bUsingLegacySaveDialog As Boolean
@@ -419,34 +419,34 @@ RETRYFILESAVE:
         ' Every record after VERSION is keyed with the password plus the version string, so a
         ' reader must decrypt the VERSION line with CIENCRPWD first to rebuild this key. Any
         ' change to the sversion2 format changes the key for the rest of the file.
-        sClass = CIENCRPWD & sversion2
+        sRecordKey = CIENCRPWD & sversion2
         ' The STATEDATE record holds the state version from Get_sVersion.
-        FileSystem.WriteLine(filen, Encrypt("STATEDATE", sClass, True), Encrypt(sVersion, sClass, True))
-        FileSystem.WriteLine(filen, Encrypt("FOOTER", sClass, True), Encrypt(sfooter, sClass, True))
-        FileSystem.WriteLine(filen, Encrypt("HEADER", sClass, True), Encrypt(sheader, sClass, True))
+        FileSystem.WriteLine(filen, Encrypt("STATEDATE", sRecordKey, True), Encrypt(sVersion, sRecordKey, True))
+        FileSystem.WriteLine(filen, Encrypt("FOOTER", sRecordKey, True), Encrypt(sfooter, sRecordKey, True))
+        FileSystem.WriteLine(filen, Encrypt("HEADER", sRecordKey, True), Encrypt(sheader, sRecordKey, True))
 
         Randomize()
         ' New dummy definedname added to the state file so that we
         ' can load older exported files.
-        cell = Int(25 * Rnd() + 1)
-        For n = 1 To cell
-            FileSystem.WriteLine(filen, Encrypt(n & "empty", sClass, True), Encrypt(n & "nohit", sClass, True))
+        nCount = Int(25 * Rnd() + 1)
+        For n = 1 To nCount
+            FileSystem.WriteLine(filen, Encrypt(n & "empty", sRecordKey, True), Encrypt(n & "nohit", sRecordKey, True))
         Next n
         
-        cell = F1Book1.DefinedNameCount()
+        nCount = F1Book1.DefinedNameCount()
         ' Selection moves to every named cell below, so selection-change handling is off until the
         ' loop ends and is turned back on before the file is closed.
         F1Book1.DoSelChange = False
-        For n = 1 To cell
+        For n = 1 To nCount
             F1Book1.Selection = F1Book1.DefinedNameByIndex(n)
-            F1Book1.GetProtection(LockStatus, LockFlag)
+            F1Book1.GetProtection(LockStatus, HiddenFlag)
             ' Only unlocked cells are saved; locked cells are never written to the file.
             If LockStatus = False Then
                 scellcont = F1Book1.Entry
                 sCellName = F1Book1.DefinedNameByIndex(n)
                 ' Names starting with "_xlfn" are skipped and not written.
                 If Left(sCellName, 5) = "_xlfn" Then GoTo SKIPCELLS
-                FileSystem.WriteLine(filen, Encrypt(sCellName, sClass, True), Encrypt(scellcont, sClass, True))
+                FileSystem.WriteLine(filen, Encrypt(sCellName, sRecordKey, True), Encrypt(scellcont, sRecordKey, True))
 SKIPCELLS:
             End If
         Next
@@ -476,14 +476,14 @@ Cleanup:
 SaveFileErr:
         writeLogItem("Save error at location =" & IntLoc, False)
         writeLogItem("Save error :" & Err.Number & " : " & Err.Description, False)
-        errmsg = Err.Number
+        errnum = Err.Number
         ' Error 32755 shows no message. Codes from 20001 to 20999 are turned into text by the
         ' spreadsheet control, and all others use ErrorToString.
-        If errmsg <> 32755 Then
-            If CShort(errmsg) > 20000 And CShort(errmsg) < 21000 Then
-                MyResult = MsgBox(F1Book1.ErrorNumberToText(errmsg), MsgBoxStyle.OkOnly, My.Application.Info.Title)
+        If errnum <> 32755 Then
+            If CShort(errnum) > 20000 And CShort(errnum) < 21000 Then
+                MyResult = MsgBox(F1Book1.ErrorNumberToText(errnum), MsgBoxStyle.OkOnly, My.Application.Info.Title)
             Else
-                MyResult = MsgBox("Error " & errmsg & Chr(13) & ErrorToString(errmsg), MsgBoxStyle.OkOnly, My.Application.Info.Title)
+                MyResult = MsgBox("Error " & errnum & Chr(13) & ErrorToString(errnum), MsgBoxStyle.OkOnly, My.Application.Info.Title)
             End If
         End If
         FileClose(filen)
