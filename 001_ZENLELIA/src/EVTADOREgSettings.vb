@@ -319,7 +319,7 @@ err_ReadXENThinClientSettingsFile:
 		
 		'Clears update data from last stored data to registry that has not yet been written to real bsa*.dll file
 		Dim fname As Object
-		Dim ReadK, ReadS, DPath As Object
+		Dim ReadSetting, ReadKeyName, DPath As Object
 		Dim tRegistryData() As RegistryData
 		
 		Dim iBsaOldRegistry(3) As RegistryData
@@ -342,11 +342,11 @@ err_ReadXENThinClientSettingsFile:
 			'crap time! we have an update file stored in this data directory!!
 			i = 1
 			While Not EOF(val)
-				Input(val, ReadS)
-				Input(val, ReadK)
+				Input(val, ReadKeyName)
+				Input(val, ReadSetting)
 				ReDim Preserve tRegistryData(i)
-				tRegistryData(i).KeyName = CStr(ReadS)
-				tRegistryData(i).Setting = CStr(ReadK)
+				tRegistryData(i).KeyName = CStr(ReadKeyName)
+				tRegistryData(i).Setting = CStr(ReadSetting)
 				
 				i = i + 1
 			End While
