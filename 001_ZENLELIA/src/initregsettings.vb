@@ -326,7 +326,7 @@ SubError1:
 
         Dim sTempStr As Object
         Dim bLastCharSpace As Boolean
-        Dim iCharType, iLenCmdLine As Integer
+        Dim iCurArg, iLenCmdLine As Integer
         Dim iCharCtr As Object
 
         sArg1 = ""
@@ -335,7 +335,7 @@ SubError1:
         iNumArgs = 0
         ' Starting as if after a space makes the first non-blank character open argument 1.
         bLastCharSpace = True
-        iCharType = 1
+        iCurArg = 1
 
         iLenCmdLine = Len(cCmdLine)
 
@@ -351,9 +351,9 @@ SubError1:
                     bLastCharSpace = False
                 End If
 
-                If iCharType = 1 Then
+                If iCurArg = 1 Then
                     sArg1 = sArg1 & sTempStr
-                ElseIf iCharType = 2 Then
+                ElseIf iCurArg = 2 Then
                     sArg2 = sArg2 & sTempStr
                 Else
                     sArg3 = sArg3 & sTempStr
@@ -363,10 +363,10 @@ SubError1:
                 ' Each run of whitespace after an argument moves to the next slot once; leading
                 ' and repeated whitespace is skipped.
                 bLastCharSpace = True
-                If iCharType = 1 Then
-                    iCharType = 2
-                ElseIf iCharType = 2 Then
-                    iCharType = 3
+                If iCurArg = 1 Then
+                    iCurArg = 2
+                ElseIf iCurArg = 2 Then
+                    iCurArg = 3
                 Else
                     ' Whitespace after the third argument ends the scan whatever follows.
                     Exit For 'we're only looking for 3 args so bail out
