@@ -390,7 +390,6 @@ SubError1:
         Dim KeyPath As String
         Dim sKeyHolder, sVersion As String
         Dim sKeyName As String
-        Dim Temp As Object
         Dim nValueType As Int32
 
         Dim sFile As String
@@ -504,8 +503,7 @@ SubError1:
         ErrNum = RegQueryValueEx(hKey, "", 0, nValueType, sKeyHolder, hKeyVal)
         RegCloseKey(hKey)
 
-        Temp = Left(sKeyHolder, hKeyVal - 1)
-        sEXEpath = Temp
+        sEXEpath = Left(sKeyHolder, hKeyVal - 1)
         ' The function succeeds only if the exe actually exists in that folder. On success the
         ' path returned includes the file name.
         lFiles = Dir(sEXEpath & "\" & sFile, FileAttribute.Normal)
