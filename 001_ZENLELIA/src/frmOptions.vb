@@ -50,9 +50,9 @@ Friend Class frmOptions
 
     Private Sub cmdGetPrevYearSettings_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdGetPrevYearSettings.Click
         On Error GoTo RollBack
-        Dim length As Integer
+        Dim iResponse As Integer
         Dim XX, YY As String
-        Dim York As String
+        Dim sVersionYear As String
         Dim sVersion As String = GARVANEX_Utilities.Get_sVersion
         Dim sQuery As String
         ' This takes the first two characters plus the last two as a number minus one. For
@@ -67,9 +67,9 @@ Friend Class frmOptions
 
         ' Style 36 is Yes/No with a question icon. A return value of 6 means Yes, and any other
         ' answer cancels.
-        length = MsgBox("Are you sure you want to overwrite all of the option settings with those from last year?", 36, "Recall Options")
+        iResponse = MsgBox("Are you sure you want to overwrite all of the option settings with those from last year?", 36, "Recall Options")
 
-        If length <> 6 Then
+        If iResponse <> MsgBoxResult.Yes Then
             MsgBox("Action canceled", 0, "Recall Options")
             Exit Sub
         End If
@@ -77,8 +77,8 @@ Friend Class frmOptions
         ' YY is padded to two digits, so a version ending in 10 reads the key ending in 09. XX &
         ' YY is the key passed to both readers below.
         XX = Microsoft.VisualBasic.Left(sVersion, 2)
-        York = Microsoft.VisualBasic.Right(sVersion, 2)
-        YY = CStr(CInt(York) - 1)
+        sVersionYear = Microsoft.VisualBasic.Right(sVersion, 2)
+        YY = CStr(CInt(sVersionYear) - 1)
         If Len(YY) = 1 Then
             YY = "0" & YY
         End If
@@ -464,7 +464,7 @@ DollarFee_CheckedChanged_Exit:
     End Sub
 
     Private Sub frmOptions_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        Dim strLocalLanguage, strHelpFile As String
+        Dim strAppPath, strHelpFile As String
         Dim iResponse As Short
         Dim x As String = GARVANEX_Utilities.Get_sVersion
         ' The title year is "20" followed by the last two version characters. For example, "24"
@@ -515,10 +515,10 @@ DollarFee_CheckedChanged_Exit:
             Me.WindowState = FormWindowState.Maximized
         End If
 
-        strLocalLanguage = EVTADOREgSettings.GetAppPath()
+        strAppPath = EVTADOREgSettings.GetAppPath()
         ' The help file name is the app path, the version and "w.chm". For example, "AB24" gives
         ' "AB24w.chm".
-        strHelpFile = strLocalLanguage & x & "w" & ".chm"
+        strHelpFile = strAppPath & x & "w" & ".chm"
         HelpProvider1.HelpNamespace = strHelpFile
 
 
@@ -762,9 +762,9 @@ PercFee_CheckedChanged_Exit:
         ' A Yes (6) turns resizing off. Any other answer writes "0" and re-checks the box. That
         ' re-check runs this handler again through the Else branch.
         If CheckBox1.CheckState = System.Windows.Forms.CheckState.Unchecked Then
-            Dim BSPuContrib As Long
-            BSPuContrib = MsgBox("Are you CERTAIN you want to turn off resizing?", 36, "Resizer")
-            If BSPuContrib = 6 Then
+            Dim lResponse As Long
+            lResponse = MsgBox("Are you CERTAIN you want to turn off resizing?", 36, "Resizer")
+            If lResponse = MsgBoxResult.Yes Then
                 SaveSetting(Get_sVersion(), "Preferences", "ResizerSet", "1")
 
 
