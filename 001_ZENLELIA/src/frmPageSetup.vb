@@ -49,7 +49,7 @@ Friend Class frmPageSetup
             gtnLeftMargin.Focus()
             Exit Sub
         End If
-        Dim sUser As String
+        Dim sVersion As String
         ' Outside residential mode only the index 0 text is saved, and the Mom and Dad keys are
         ' left as they were.
         If GARVANEX_KS_Utilities.GetSpecificField("RESIDENTIAL") = "D" Then
@@ -65,13 +65,13 @@ Friend Class frmPageSetup
         End If
         ' SaveSetting files these values under this name for the current Windows user, so each
         ' version prefix keeps its own preferences.
-        sUser = GARVANEX_Utilities.Get_sVersion
-        SaveSetting(sUser, "Preferences", "BottomMargin", gtnBottomMargin.TextDisplay)
-        SaveSetting(sUser, "Preferences", "TopMargin", gtnTopMargin.TextDisplay)
-        SaveSetting(sUser, "Preferences", "RightMargin", gtnRightMargin.TextDisplay)
-        SaveSetting(sUser, "Preferences", "LeftMargin", gtnLeftMargin.TextDisplay)
-        SaveSetting(sUser, "Preferences", "PrintToFit", Check1.CheckState)
-        SaveSetting(sUser, "Preferences", "PrintScale", gtnPrintScale.TextDisplay)
+        sVersion = GARVANEX_Utilities.Get_sVersion
+        SaveSetting(sVersion, "Preferences", "BottomMargin", gtnBottomMargin.TextDisplay)
+        SaveSetting(sVersion, "Preferences", "TopMargin", gtnTopMargin.TextDisplay)
+        SaveSetting(sVersion, "Preferences", "RightMargin", gtnRightMargin.TextDisplay)
+        SaveSetting(sVersion, "Preferences", "LeftMargin", gtnLeftMargin.TextDisplay)
+        SaveSetting(sVersion, "Preferences", "PrintToFit", Check1.CheckState)
+        SaveSetting(sVersion, "Preferences", "PrintScale", gtnPrintScale.TextDisplay)
         Me.Close()
 
     End Sub
@@ -195,39 +195,39 @@ Friend Class frmPageSetup
             cmdApplyToAll.Visible = False
         End If
 
-        Dim sUser As String
-        sUser = GARVANEX_Utilities.Get_sVersion
+        Dim sVersion As String
+        sVersion = GARVANEX_Utilities.Get_sVersion
 		' settings Name, Key, Value , default value
 
         If Microsoft.VisualBasic.Left(gsVersion, 2) = "KS" Then
             ' The default applies only when the key is missing. These fallbacks are separate from
             ' the Defaults button values.
-            gtnBottomMargin.Text = GetSetting(sUser, "Preferences", "BottomMargin", CStr(1))
-            gtnTopMargin.Text = GetSetting(sUser, "Preferences", "TopMargin", CStr(1.6))
-            gtnRightMargin.Text = GetSetting(sUser, "Preferences", "RightMargin", CStr(0.5))
-            gtnLeftMargin.Text = GetSetting(sUser, "Preferences", "LeftMargin", CStr(0.5))
+            gtnBottomMargin.Text = GetSetting(sVersion, "Preferences", "BottomMargin", CStr(1))
+            gtnTopMargin.Text = GetSetting(sVersion, "Preferences", "TopMargin", CStr(1.6))
+            gtnRightMargin.Text = GetSetting(sVersion, "Preferences", "RightMargin", CStr(0.5))
+            gtnLeftMargin.Text = GetSetting(sVersion, "Preferences", "LeftMargin", CStr(0.5))
             ' CheckState is stored as its integer value. A stored value that isn't numeric makes
             ' CShort throw.
-            Check1.CheckState = CShort(GetSetting(sUser, "Preferences", "PrintToFit", CStr(CheckState.Checked)))
-            gtnPrintScale.Text = GetSetting(sUser, "Preferences", "PrintScale", CStr(400))
+            Check1.CheckState = CShort(GetSetting(sVersion, "Preferences", "PrintToFit", CStr(CheckState.Checked)))
+            gtnPrintScale.Text = GetSetting(sVersion, "Preferences", "PrintScale", CStr(400))
             ' Setting CheckState raises no event when the value doesn't change, so this call keeps
             ' the scale field's visibility in step with the loaded value.
             Check1_CheckStateChanged(Check1, New System.EventArgs())
         ElseIf Microsoft.VisualBasic.Left(gsVersion, 2) = "MO" Then
-            gtnBottomMargin.Text = GetSetting(sUser, "Preferences", "BottomMargin", CStr(0.75))
-            gtnTopMargin.Text = GetSetting(sUser, "Preferences", "TopMargin", CStr(1))
-            gtnRightMargin.Text = GetSetting(sUser, "Preferences", "RightMargin", CStr(0.75))
-            gtnLeftMargin.Text = GetSetting(sUser, "Preferences", "LeftMargin", CStr(0.75))
-            Check1.CheckState = CShort(GetSetting(sUser, "Preferences", "PrintToFit", CStr(CheckState.Checked)))
-            gtnPrintScale.Text = GetSetting(sUser, "Preferences", "PrintScale", CStr(400))
+            gtnBottomMargin.Text = GetSetting(sVersion, "Preferences", "BottomMargin", CStr(0.75))
+            gtnTopMargin.Text = GetSetting(sVersion, "Preferences", "TopMargin", CStr(1))
+            gtnRightMargin.Text = GetSetting(sVersion, "Preferences", "RightMargin", CStr(0.75))
+            gtnLeftMargin.Text = GetSetting(sVersion, "Preferences", "LeftMargin", CStr(0.75))
+            Check1.CheckState = CShort(GetSetting(sVersion, "Preferences", "PrintToFit", CStr(CheckState.Checked)))
+            gtnPrintScale.Text = GetSetting(sVersion, "Preferences", "PrintScale", CStr(400))
             Check1_CheckStateChanged(Check1, New System.EventArgs())
         Else
-            gtnBottomMargin.Text = GetSetting(sUser, "Preferences", "BottomMargin", CStr(1))
-            gtnTopMargin.Text = GetSetting(sUser, "Preferences", "TopMargin", CStr(1))
-            gtnRightMargin.Text = GetSetting(sUser, "Preferences", "RightMargin", CStr(1))
-            gtnLeftMargin.Text = GetSetting(sUser, "Preferences", "LeftMargin", CStr(1))
-            Check1.CheckState = CShort(GetSetting(sUser, "Preferences", "PrintToFit", CStr(CheckState.Checked)))
-            gtnPrintScale.Text = GetSetting(sUser, "Preferences", "PrintScale", CStr(400))
+            gtnBottomMargin.Text = GetSetting(sVersion, "Preferences", "BottomMargin", CStr(1))
+            gtnTopMargin.Text = GetSetting(sVersion, "Preferences", "TopMargin", CStr(1))
+            gtnRightMargin.Text = GetSetting(sVersion, "Preferences", "RightMargin", CStr(1))
+            gtnLeftMargin.Text = GetSetting(sVersion, "Preferences", "LeftMargin", CStr(1))
+            Check1.CheckState = CShort(GetSetting(sVersion, "Preferences", "PrintToFit", CStr(CheckState.Checked)))
+            gtnPrintScale.Text = GetSetting(sVersion, "Preferences", "PrintScale", CStr(400))
             Check1_CheckStateChanged(Check1, New System.EventArgs())
         End If
 
