@@ -10,7 +10,7 @@ Friend Class frmParentPercent
 		' leaves its label at the designer default rather than stopping the dialog.
 		On Error Resume Next
 		Dim wkstring As String
-		Dim PTADJPERCENTAGE As Double
+		Dim PTACalc As Double
 
 		Dim wktrimmedMotherLabel As String = Trim(FrmMainWin99.MOTHERLABEL.Text)
 		Dim wktrimmedFatherLabel As String = Trim(FrmMainWin99.FATHERLABEL.Text)
@@ -31,7 +31,7 @@ Friend Class frmParentPercent
 			If IsNumeric(GetSpecificField("PTADJPERCENT")) Then
 				' The worksheet holds this percentage with the opposite sign, so a stored -20
 				' shows as 20. SetPTFieldsinKBS flips it back on save.
-				PTADJPERCENT.Text = CStr(CDbl(Val(GetSpecificField("PTADJPERCENT"))) * -1)
+				PTADJPERCENT.Text = CStr(Val(GetSpecificField("PTADJPERCENT")) * -1)
 			Else : PTADJPERCENT.Text = CStr(0)
 			End If
 
@@ -39,12 +39,12 @@ Friend Class frmParentPercent
 					(IsNumeric(lblLINED5.Text)) Then
 				' Stays 0 when either side is not numeric, so the result line then equals the line
 				' amount.
-				PTADJPERCENTAGE = CDbl(Val(lblLINED5.Text) * (Val(PTADJPERCENT.TextDisplay) / 100))
-				If PTADJPERCENTAGE < 0 Then
+				PTACalc = Val(lblLINED5.Text) * (Val(PTADJPERCENT.TextDisplay) / 100)
+				If PTACalc < 0 Then
 					' A negative amount is shown in parentheses. For example, 500.00 at -10% gives
 					' -50, shown as (50.00).
-					lblPTADJPERCENT.Text = "(" & VB6.Format(System.Math.Abs(PTADJPERCENTAGE), "#0.00") & ")"
-				Else : lblPTADJPERCENT.Text = VB6.Format(PTADJPERCENTAGE, "#0.00")
+					lblPTADJPERCENT.Text = "(" & VB6.Format(System.Math.Abs(PTACalc), "#0.00") & ")"
+				Else : lblPTADJPERCENT.Text = VB6.Format(PTACalc, "#0.00")
 				End If
 			Else
 				lblPTADJPERCENT.Text = "0.00"
@@ -55,7 +55,7 @@ Friend Class frmParentPercent
 			Else
 				' Adds the adjustment to the line amount. For example, 500.00 at 10% gives 50.00,
 				' so the result is 550.00.
-				lblADJRESULT.Text = VB6.Format(CDbl(lblLINED5.Text) + CDbl(PTADJPERCENTAGE), "#0.00")
+				lblADJRESULT.Text = VB6.Format(CDbl(lblLINED5.Text) + PTACalc, "#0.00")
 			End If
 
 			_Label1_6.Visible = True
@@ -116,10 +116,10 @@ Friend Class frmParentPercent
 
 				If (IsNumeric(PTMOMADJPERCENTDK.TextDisplay)) And _
 						(IsNumeric(lblMOMLINED5.Text)) Then
-					PTADJPERCENTAGE = CDbl(Val(lblMOMLINED5.Text) * (CDbl(PTMOMADJPERCENTDK.TextDisplay) / 100))
-					If PTADJPERCENTAGE < 0 Then
-						lblPTMOMADJPERCENTDK.Text = "(" & VB6.Format(System.Math.Abs(PTADJPERCENTAGE), "#0.00") & ")"
-					Else : lblPTMOMADJPERCENTDK.Text = VB6.Format(PTADJPERCENTAGE, "#0.00")
+					PTACalc = Val(lblMOMLINED5.Text) * (CDbl(PTMOMADJPERCENTDK.TextDisplay) / 100)
+					If PTACalc < 0 Then
+						lblPTMOMADJPERCENTDK.Text = "(" & VB6.Format(System.Math.Abs(PTACalc), "#0.00") & ")"
+					Else : lblPTMOMADJPERCENTDK.Text = VB6.Format(PTACalc, "#0.00")
 					End If
 				Else
 					lblPTMOMADJPERCENTDK.Text = "0.00"
@@ -128,7 +128,7 @@ Friend Class frmParentPercent
 				If Not IsNumeric(lblMOMLINED5.Text) Then
 					lblPTMOMADJRESULTDK.Text = ""
 				Else
-					lblPTMOMADJRESULTDK.Text = VB6.Format(CDbl(lblMOMLINED5.Text) + CDbl(PTADJPERCENTAGE), "#0.00")
+					lblPTMOMADJRESULTDK.Text = VB6.Format(CDbl(lblMOMLINED5.Text) + PTACalc, "#0.00")
 				End If
 
 				PTMOMADJPERCENTDK.Visible = True
@@ -149,10 +149,10 @@ Friend Class frmParentPercent
 
 				If (IsNumeric(PTDADADJPERCENTMK.TextDisplay)) And _
 						(IsNumeric(lblDADLINED5.Text)) Then
-					PTADJPERCENTAGE = CDbl(Val(lblDADLINED5.Text) * (CDbl(PTDADADJPERCENTMK.TextDisplay) / 100))
-					If PTADJPERCENTAGE < 0 Then
-						lblPTDADADJPERCENTMK.Text = "(" & VB6.Format(System.Math.Abs(PTADJPERCENTAGE), "#0.00") & ")"
-					Else : lblPTDADADJPERCENTMK.Text = VB6.Format(PTADJPERCENTAGE, "#0.00")
+					PTACalc = Val(lblDADLINED5.Text) * (CDbl(PTDADADJPERCENTMK.TextDisplay) / 100)
+					If PTACalc < 0 Then
+						lblPTDADADJPERCENTMK.Text = "(" & VB6.Format(System.Math.Abs(PTACalc), "#0.00") & ")"
+					Else : lblPTDADADJPERCENTMK.Text = VB6.Format(PTACalc, "#0.00")
 					End If
 				Else
 					lblPTDADADJPERCENTMK.Text = "0.00"
@@ -161,7 +161,7 @@ Friend Class frmParentPercent
 				If Not IsNumeric(lblDADLINED5.Text) Then
 					lblPTDADADJRESULTMK.Text = ""
 				Else
-					lblPTDADADJRESULTMK.Text = VB6.Format(CDbl(lblDADLINED5.Text) + CDbl(PTADJPERCENTAGE), "#0.00")
+					lblPTDADADJRESULTMK.Text = VB6.Format(CDbl(lblDADLINED5.Text) + PTACalc, "#0.00")
 				End If
 
 				PTDADADJPERCENTMK.Visible = True
@@ -212,14 +212,14 @@ Friend Class frmParentPercent
 	''' typing.
 	''' </summary>
 	Private Sub PTADJPERCENT_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PTADJPERCENT.Change
-		Dim PTADJPERCENTAGE As Double
+		Dim PTACalc As Double
 
 		If (IsNumeric(PTADJPERCENT.TextDisplay)) And _
 				(IsNumeric(lblLINED5.Text)) Then
-			PTADJPERCENTAGE = CDbl(Val(lblLINED5.Text) * (Val(PTADJPERCENT.TextDisplay) / 100))
-			If PTADJPERCENTAGE < 0 Then
-				lblPTADJPERCENT.Text = "(" & VB6.Format(System.Math.Abs(PTADJPERCENTAGE), "#0.00") & ")"
-			Else : lblPTADJPERCENT.Text = VB6.Format(PTADJPERCENTAGE, "#0.00")
+			PTACalc = Val(lblLINED5.Text) * (Val(PTADJPERCENT.TextDisplay) / 100)
+			If PTACalc < 0 Then
+				lblPTADJPERCENT.Text = "(" & VB6.Format(System.Math.Abs(PTACalc), "#0.00") & ")"
+			Else : lblPTADJPERCENT.Text = VB6.Format(PTACalc, "#0.00")
 			End If
 		Else
 			lblPTADJPERCENT.Text = "0.00"
@@ -228,7 +228,7 @@ Friend Class frmParentPercent
 		If Not IsNumeric(lblLINED5.Text) Then
 			lblADJRESULT.Text = ""
 		Else
-			lblADJRESULT.Text = VB6.Format(CDbl(lblLINED5.Text) + CDbl(PTADJPERCENTAGE), "#0.00")
+			lblADJRESULT.Text = VB6.Format(CDbl(lblLINED5.Text) + PTACalc, "#0.00")
 		End If
 	End Sub
 
@@ -254,14 +254,14 @@ Friend Class frmParentPercent
 	''' Same calculation as PTADJPERCENT_Change, for the father's joint-custody column.
 	''' </summary>
 	Private Sub PTDADADJPERCENTMK_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PTDADADJPERCENTMK.Change
-		Dim PTADJPERCENTAGE As Double
+		Dim PTACalc As Double
 
 		If (IsNumeric(PTDADADJPERCENTMK.TextDisplay)) And _
 				(IsNumeric(lblDADLINED5.Text)) Then
-			PTADJPERCENTAGE = CDbl(Val(lblDADLINED5.Text) * (CDbl(PTDADADJPERCENTMK.TextDisplay) / 100))
-			If PTADJPERCENTAGE < 0 Then
-				lblPTDADADJPERCENTMK.Text = "(" & VB6.Format(System.Math.Abs(PTADJPERCENTAGE), "#0.00") & ")"
-			Else : lblPTDADADJPERCENTMK.Text = VB6.Format(PTADJPERCENTAGE, "#0.00")
+			PTACalc = Val(lblDADLINED5.Text) * (CDbl(PTDADADJPERCENTMK.TextDisplay) / 100)
+			If PTACalc < 0 Then
+				lblPTDADADJPERCENTMK.Text = "(" & VB6.Format(System.Math.Abs(PTACalc), "#0.00") & ")"
+			Else : lblPTDADADJPERCENTMK.Text = VB6.Format(PTACalc, "#0.00")
 			End If
 		Else
 			lblPTDADADJPERCENTMK.Text = "0.00"
@@ -270,7 +270,7 @@ Friend Class frmParentPercent
 		If Not IsNumeric(lblDADLINED5.Text) Then
 			lblPTDADADJRESULTMK.Text = ""
 		Else
-			lblPTDADADJRESULTMK.Text = VB6.Format(CDbl(lblDADLINED5.Text) + CDbl(PTADJPERCENTAGE), "#0.00")
+			lblPTDADADJRESULTMK.Text = VB6.Format(CDbl(lblDADLINED5.Text) + PTACalc, "#0.00")
 		End If
 	End Sub
 
@@ -292,14 +292,14 @@ Friend Class frmParentPercent
 	''' Same calculation as PTADJPERCENT_Change, for the mother's joint-custody column.
 	''' </summary>
 	Private Sub PTMOMADJPERCENTDK_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PTMOMADJPERCENTDK.Change
-		Dim PTADJPERCENTAGE As Double
+		Dim PTACalc As Double
 
 		If (IsNumeric(PTMOMADJPERCENTDK.TextDisplay)) And _
 				(IsNumeric(lblMOMLINED5.Text)) Then
-			PTADJPERCENTAGE = CDbl(Val(lblMOMLINED5.Text) * (CDbl(PTMOMADJPERCENTDK.TextDisplay) / 100))
-			If PTADJPERCENTAGE < 0 Then
-				lblPTMOMADJPERCENTDK.Text = "(" & VB6.Format(System.Math.Abs(PTADJPERCENTAGE), "#0.00") & ")"
-			Else : lblPTMOMADJPERCENTDK.Text = VB6.Format(PTADJPERCENTAGE, "#0.00")
+			PTACalc = Val(lblMOMLINED5.Text) * (CDbl(PTMOMADJPERCENTDK.TextDisplay) / 100)
+			If PTACalc < 0 Then
+				lblPTMOMADJPERCENTDK.Text = "(" & VB6.Format(System.Math.Abs(PTACalc), "#0.00") & ")"
+			Else : lblPTMOMADJPERCENTDK.Text = VB6.Format(PTACalc, "#0.00")
 			End If
 		Else
 			lblPTMOMADJPERCENTDK.Text = "0.00"
@@ -308,7 +308,7 @@ Friend Class frmParentPercent
 		If Not IsNumeric(lblMOMLINED5.Text) Then
 			lblPTMOMADJRESULTDK.Text = ""
 		Else
-			lblPTMOMADJRESULTDK.Text = VB6.Format(CDbl(lblMOMLINED5.Text) + CDbl(PTADJPERCENTAGE), "#0.00")
+			lblPTMOMADJRESULTDK.Text = VB6.Format(CDbl(lblMOMLINED5.Text) + PTACalc, "#0.00")
 		End If
 	End Sub
 
