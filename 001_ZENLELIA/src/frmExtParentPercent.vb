@@ -18,7 +18,7 @@ Friend Class frmExtParentPercent
         Dim EPTACalc As Double
         Dim MOMName As String
         Dim DADName As String
-        Dim num As String
+        Dim sResidential As String
 
         ' Any failing lookup or conversion below is skipped, which can leave a label blank or at
         ' its earlier value.
@@ -30,12 +30,12 @@ Friend Class frmExtParentPercent
 
         ' Only "M" or "F" selects the single-parent layout. Any other value, including empty,
         ' takes the shared branch.
-        num = GetSpecificField("RESIDENTIAL")
+        sResidential = GetSpecificField("RESIDENTIAL")
 
-        If num = "M" Or num = "F" Then  'If not shared use line D.4
+        If sResidential = "M" Or sResidential = "F" Then  'If not shared use line D.4
 
             ' With "F" the mother's line D.4 and name are shown. With "M" the father's are shown.
-            If num = "F" Then
+            If sResidential = "F" Then
                 lblLINED5.Text = VB6.Format(GetSpecificField("MOMLINED4"), "#0.00")
                 _Label1_6.Text = MOMName
             Else
@@ -246,11 +246,11 @@ Friend Class frmExtParentPercent
 	''' selector tests as Load, so it writes the same fields Load displayed.
 	''' </summary>
 	Public Sub SetEPTFieldsinKBS()
-		Dim num As String
+		Dim sResidential As String
 
-        num = GetSpecificField("RESIDENTIAL")
+        sResidential = GetSpecificField("RESIDENTIAL")
 
-        If num = "M" Or num = "F" Then
+        If sResidential = "M" Or sResidential = "F" Then
             ' The percentage is written with its sign flipped back. CDbl raises an error if
             ' TextDisplay is not numeric.
             ResetFieldInF1Book("NONDIVEPTAPCT", CStr(-CDbl(PTADJPERCENT.TextDisplay)), True)
