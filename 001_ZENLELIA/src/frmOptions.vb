@@ -99,7 +99,7 @@ Friend Class frmOptions
         Dim iApplyEnforcement As Integer
         Dim iNLTZ As Integer
         Dim sEmailAddress As String
-        Dim sOtherPref As String
+        Dim sMaintUseJoco As String
 
         Dim sWorksheet As String
         Dim sDetails As String
@@ -110,7 +110,7 @@ Friend Class frmOptions
         Dim sPrintAsOneFile As String
         Dim sESignature As String
 
-        getKSPrefs(XX & YY, sPrepareFor, sFirmName, sStreetAddress, sAddress2, sCityState, sPhone, sDollarAmount, sMaxFee, sPercentage, sMotherLabel, sFatherLabel, sAttorneyName, sMaintPercent, iApplyEnforcement, iNLTZ, sEmailAddress, sOtherPref)
+        getKSPrefs(XX & YY, sPrepareFor, sFirmName, sStreetAddress, sAddress2, sCityState, sPhone, sDollarAmount, sMaxFee, sPercentage, sMotherLabel, sFatherLabel, sAttorneyName, sMaintPercent, iApplyEnforcement, iNLTZ, sEmailAddress, sMaintUseJoco)
 
         GARVANEX_Utilities.getprefFromReg(XX & YY, sWorksheet, sDetails, sCover, sSavePath, sShowSplash, sApplyToPrevious, sPrintAsOneFile, sESignature)
 
@@ -272,7 +272,7 @@ Friend Class frmOptions
             Me.chkNLTZ.CheckState = System.Windows.Forms.CheckState.Checked
         End If
 
-        ' The JoCo option is always cleared after a recall, because neither reader returns it.
+        ' The JoCo option is always cleared after a recall; the value read into sMaintUseJoco is not used.
         Me.chkUseJocoGuidelines.CheckState = System.Windows.Forms.CheckState.Unchecked
         MsgBox("Done! Review the settings and click SAVE", MsgBoxStyle.Information, "Recall Options")
 
