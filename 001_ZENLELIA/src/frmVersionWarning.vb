@@ -27,9 +27,9 @@ Friend Class frmVersionWarning
 		Else
 			FrmMainWin99.MOTHERLABEL.Top = FrmMainWin99.RESPONDENT.Top
 			FrmMainWin99.FATHERLABEL.Top = FrmMainWin99.PETITIONER.Top
-			sVal = "PETITIONERLABEL"
-			sName = FrmMainWin99.FATHERLABEL.Text
-			GARVANEX_Utilities.ResetFieldInF1Book(sVal, sName, False)
+			sName = "PETITIONERLABEL"
+			sVal = FrmMainWin99.FATHERLABEL.Text
+			GARVANEX_Utilities.ResetFieldInF1Book(sName, sVal, False)
 		End If
 		Me.Close()
 	End Sub
