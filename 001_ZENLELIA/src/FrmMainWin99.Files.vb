@@ -26,7 +26,7 @@ Partial Class FrmMainWin99
     Private Sub mnuFileSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileSave.Click, tbSave.Click
         savefile(GetSetting(Get_sVersion(), "FILELIST", "Currentfile", "") <> "", 0)
         If Not gbTemp And GetSetting(Get_sVersion(), "Preferences", "InformOnSave", 0) = 1 Then
-            MsgBox("Save Complete!", 0, "Save File")
+            MsgBox("Save Complete!", MsgBoxStyle.OkOnly, "Save File")
         End If
     End Sub
 

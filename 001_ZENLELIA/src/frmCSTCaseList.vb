@@ -21,8 +21,7 @@ Friend Class frmCSTCaseList
 				If OpenCSTCase((nID)) Then 
 					Call GARVANEX_KS_Utilities.SetCSTCaseNameVisibility()
 					
-					Dim strFilelistmanage As String = ""
-					Call GARVANEX_Utilities.filelistmanage(strFilelistmanage)
+					Call GARVANEX_Utilities.filelistmanage("")
 					
 					Me.Hide()
 				Else
