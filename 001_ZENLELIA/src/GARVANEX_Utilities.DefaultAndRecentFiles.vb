@@ -28,9 +28,9 @@ Partial Module GARVANEX_Utilities
             Dim FooterStr As Object
             Dim HeaderStr As Object
             Dim filename As String
-            Dim Lookat As Object
+            Dim EntryStr As Object
             Dim lNameNum As Object
-            Dim LocationStr As Object
+            Dim PrintFooterStr As Object
             Dim objectcount As Object
             Dim TempStr As Object
 
@@ -72,7 +72,7 @@ Partial Module GARVANEX_Utilities
             End If
 
 
-            LocationStr = f1book1.PrintFooter
+            PrintFooterStr = f1book1.PrintFooter
             HeaderStr = f1book1.PrintHeader
             ' On Error Resume Next Deleted to ensure error trap on output to file
             filename = GetSetting(VersionString, "Preferences", "Def_file_locs", "C:\program files\Alvotra\support\") & "Default." & UCase(defaultext)  'Example - C:\program files\Alvotra\support\default.mo8
@@ -91,7 +91,7 @@ Partial Module GARVANEX_Utilities
             ' number is left out.
             WriteLine(curFileNumber, "VERSION", My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Revision & " - MR" & GetBSSetting(Get_sVersion(), "Preferences", "CurMaintRel", "Unknown"))
             WriteLine(curFileNumber, "STATEDATE", VersionString)
-            WriteLine(curFileNumber, "FOOTER", LocationStr)
+            WriteLine(curFileNumber, "FOOTER", PrintFooterStr)
             WriteLine(curFileNumber, "HEADER", HeaderStr)
 
             objectcount = f1book1.DefinedNameCount()
@@ -109,15 +109,15 @@ Partial Module GARVANEX_Utilities
                 f1book1.GetProtection(Nothing, Locked)
 
                 If Locked = False Then
-                    Lookat = f1book1.Entry
+                    EntryStr = f1book1.Entry
                     TempStr = f1book1.DefinedNameByIndex(lNameNum)
                     ' The case number key is still written, but with an empty value, so a case
                     ' number is never stored as a default.
                     If TempStr = "CSTCASENUM" Then
-                        Lookat = ""
+                        EntryStr = ""
                     End If
-                    WriteLine(curFileNumber, TempStr, Lookat)
-                    Lookat = ""
+                    WriteLine(curFileNumber, TempStr, EntryStr)
+                    EntryStr = ""
                 End If
 
             Next
@@ -182,7 +182,7 @@ ErrSection:
         Public Sub SaveForChkUpdate()
             Dim VersionString As String
             Dim FullVersionname As String
-            Dim JUST_CREATED As Object
+            Dim CURRENT_FILE As Object
             Dim bFileNamed As Boolean
 
             VersionString = Get_sVersion()
@@ -193,10 +193,10 @@ ErrSection:
                 Select Case CShort(MsgBox("Do you want to save your changes?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, FullVersionname))
                     'Saves the changes in the present file
                     Case MsgBoxResult.Yes
-                        JUST_CREATED = GetSetting(VersionString, "FILELIST", "Currentfile", "")
+                        CURRENT_FILE = GetSetting(VersionString, "FILELIST", "Currentfile", "")
                         ' An empty Currentfile setting means the sheet has no stored file name
                         ' yet, so savefile is told the file is not named.
-                        If (JUST_CREATED = "") Then 'If File is just taken then it will be true
+                        If (CURRENT_FILE = "") Then 'If File is just taken then it will be true
                             bFileNamed = False
                         Else 'If File has not just been created then it will be false
                             bFileNamed = True
