@@ -420,74 +420,74 @@ ErrSection:
                 bApplySets = GetSetting(VersionString, "Preferences", "ApplySettings", "False")
 
                 If "True" = bApplySets Then
-                    Dim strTFRatio As String = ""
+                    Dim strForWho As String = ""
 
                     Dim strMOWorksheetA As String
                     Dim strMOWorksheetB As String
                     Dim strMOWorksheetC As String
                     Dim strMOWorksheetD As String
 
-                    Dim strTFGuideline As String = ""
-                    Dim strCFGuideline As String = ""
-                    Dim strStateEst As String = ""
-                    Dim strCOLASect As String = ""
-                    Dim strCatBatStatus As String = ""
+                    Dim strFirm As String = ""
+                    Dim strStreet As String = ""
+                    Dim strAddress2 As String = ""
+                    Dim strCity As String = ""
+                    Dim strPhone As String = ""
 
-                    Dim strMNTrustee As Object = ""
-                    Dim strMOTrustee As Object = ""
-                    Dim strCustodyTrustee As Object = ""
-                    Dim strMedSupp As String = ""
-                    Dim strMedSupIncred As String = ""
-                    Dim strDepDepnt As String = ""
-                    Dim strSOTrustee As String
+                    Dim strFeeFixed As Object = ""
+                    Dim strFeeMax As Object = ""
+                    Dim strFeePercent As Object = ""
+                    Dim strMotherLabel As String = ""
+                    Dim strFatherLabel As String = ""
+                    Dim strAttorneyName As String = ""
+                    Dim strFeeType As String
 
-                    Dim strDefaultFileName As String
-                    Dim varShouldShowMessage As Integer
-                    Dim varRowShift As Integer
-                    Dim strTBDFtlFileName As String
-                    Dim varTBDTexMessage As String
-                    Dim bMOCalculations As Integer
+                    Dim strMaintPercent As String
+                    Dim nApplyEnforcement As Integer
+                    Dim nApplyNLTZ As Integer
+                    Dim strEmailAddress As String
+                    Dim strMaintUseJoCo As String
+                    Dim nClearModified As Integer
 
                     ' The test is true when the last 12 characters of CurPrefFile are a backslash
                     ' followed by "default". For example, "...\default.ks8" is exactly 12
-                    ' characters, so bMOCalculations becomes 1.
+                    ' characters, so nClearModified becomes 1.
                     If (VB.Left(LCase(VB.Right(CurPrefFile, 12)), 1) = "\") And (Mid(LCase(VB.Right(CurPrefFile, 12)), 2, 7) = "default") Then
-                        bMOCalculations = 1
+                        nClearModified = 1
                     Else
-                        bMOCalculations = 0
+                        nClearModified = 0
                     End If
 
                     ' Kansas and Texas read the trustee fee preferences first, then their state
                     ' preferences, and both write through SavePrefToF1Book. Missouri uses its own
                     ' pair of calls. Any other version applies nothing.
                     If gsVersion = gcKANSAS Then
-                        getTrusteeFeePrefs(VersionString, strMNTrustee, strMOTrustee, strCustodyTrustee, strSOTrustee)
-                        getKSPrefs(VersionString, strTFRatio, strTFGuideline, strCFGuideline,
-                           strStateEst, strCOLASect, strCatBatStatus,
-                           strMNTrustee, strMOTrustee, strCustodyTrustee, strMedSupp, strMedSupIncred,
-                           strDepDepnt, strDefaultFileName, varShouldShowMessage, varRowShift, strTBDFtlFileName, varTBDTexMessage)
+                        getTrusteeFeePrefs(VersionString, strFeeFixed, strFeeMax, strFeePercent, strFeeType)
+                        getKSPrefs(VersionString, strForWho, strFirm, strStreet,
+                           strAddress2, strCity, strPhone,
+                           strFeeFixed, strFeeMax, strFeePercent, strMotherLabel, strFatherLabel,
+                           strAttorneyName, strMaintPercent, nApplyEnforcement, nApplyNLTZ, strEmailAddress, strMaintUseJoCo)
 
-                        SavePrefToF1Book(strTFRatio, strTFGuideline, strCFGuideline,
-                         strStateEst, strCOLASect, strCatBatStatus,
-                         strMNTrustee, strMOTrustee, strCustodyTrustee, strMedSupp, strMedSupIncred,
-                         strDepDepnt, bMOCalculations, varShouldShowMessage, varRowShift, strTBDFtlFileName, "")
+                        SavePrefToF1Book(strForWho, strFirm, strStreet,
+                         strAddress2, strCity, strPhone,
+                         strFeeFixed, strFeeMax, strFeePercent, strMotherLabel, strFatherLabel,
+                         strAttorneyName, nClearModified, nApplyEnforcement, nApplyNLTZ, strEmailAddress, "")
                     ElseIf gsVersion = gcMISSOURI Then
-                        getMoPrefs(VersionString, strTFGuideline, strCFGuideline, strStateEst, strCOLASect, strCatBatStatus)
-                        SaveMOPrefToF1Book(strTFGuideline, strCFGuideline, strStateEst, strCOLASect, strCatBatStatus)
+                        getMoPrefs(VersionString, strFirm, strStreet, strAddress2, strCity, strPhone)
+                        SaveMOPrefToF1Book(strFirm, strStreet, strAddress2, strCity, strPhone)
 
                     ElseIf gsVersion = gcTEXAS Then
-                        getTrusteeFeePrefs(VersionString, strMNTrustee, strMOTrustee, strCustodyTrustee, strSOTrustee)
-                        getTXPrefs(VersionString, strTFRatio, strTFGuideline, strCFGuideline,
-                               strStateEst, strCOLASect, strCatBatStatus,
-                               strMNTrustee, strMOTrustee, strCustodyTrustee, strMedSupp, strMedSupIncred,
-                               strDepDepnt)
+                        getTrusteeFeePrefs(VersionString, strFeeFixed, strFeeMax, strFeePercent, strFeeType)
+                        getTXPrefs(VersionString, strForWho, strFirm, strStreet,
+                               strAddress2, strCity, strPhone,
+                               strFeeFixed, strFeeMax, strFeePercent, strMotherLabel, strFatherLabel,
+                               strAttorneyName)
 
-                        ' Texas passes 0, 0, "" and "" for the message, row shift and file name
+                        ' Texas passes 0, 0 and "" for the enforcement, NLTZ and e-mail address
                         ' arguments that Kansas fills from getKSPrefs.
-                        SavePrefToF1Book(strTFRatio, strTFGuideline, strCFGuideline,
-                              strStateEst, strCOLASect, strCatBatStatus,
-                              strMNTrustee, strMOTrustee, strCustodyTrustee, strMedSupp, strMedSupIncred,
-                              strDepDepnt, bMOCalculations, 0, 0, "", "")
+                        SavePrefToF1Book(strForWho, strFirm, strStreet,
+                              strAddress2, strCity, strPhone,
+                              strFeeFixed, strFeeMax, strFeePercent, strMotherLabel, strFatherLabel,
+                              strAttorneyName, nClearModified, 0, 0, "", "")
 
                     End If
                 End If
