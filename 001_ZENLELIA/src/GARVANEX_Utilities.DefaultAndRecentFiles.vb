@@ -414,12 +414,12 @@ ErrSection:
                 f1book1.Sheet = 1
                 f1book1.SetActiveCell( 1, 1 )
 
-                Dim bApplySets As String
+                Dim strApplySettings As String
                 ' The preference is stored as text. Only the exact string "True" applies the saved
                 ' state preferences.
-                bApplySets = GetSetting(VersionString, "Preferences", "ApplySettings", "False")
+                strApplySettings = GetSetting(VersionString, "Preferences", "ApplySettings", "False")
 
-                If "True" = bApplySets Then
+                If "True" = strApplySettings Then
                     Dim strForWho As String = ""
 
                     Dim strMOWorksheetA As String
@@ -493,11 +493,11 @@ ErrSection:
                 End If
 
                 ''********* Need to Set the Child DOB's  *****************
-                Dim strChild1DOB, strChild1DOBHldr As String
-                strChild1DOB = ""
-                strChild1DOBHldr = ""
+                Dim strChild1Name, strChild1NameHldr As String
+                strChild1Name = ""
+                strChild1NameHldr = ""
 
-                strChild1DOB = GetSpecificField("CHILD1NAME")
+                strChild1Name = GetSpecificField("CHILD1NAME")
 
                 ' The on-screen fields are refreshed from the book after any preferences have been
                 ' written, so they show the applied values.
@@ -508,7 +508,7 @@ ErrSection:
                     refreshopposingentries()
                 End If
 
-                strChild1DOBHldr = GetSpecificField("CHILD1NAME")
+                strChild1NameHldr = GetSpecificField("CHILD1NAME")
                 ' Modified is cleared last, so the reload, the applied preferences and the refresh
                 ' are not treated as user edits when the next save prompt is checked.
                 f1book1.Modified = False
