@@ -208,7 +208,7 @@ ErrSection:
                         ' InformOnSave is compared with 1. Any other stored value, including the
                         ' default of 0, skips the confirmation.
                         If GetSetting(Get_sVersion(), "Preferences", "InformOnSave", 0) = 1 Then
-                            MsgBox("Save Complete!", 0, "Save File")
+                            MsgBox("Save Complete!", MsgBoxStyle.OkOnly, "Save File")
                         End If
                     Case MsgBoxResult.No
                         f1book1.Modified = False 'resets "modifed" property to false
@@ -243,7 +243,7 @@ ErrSection:
 
             'The function will open the most recent file selected from the file menu
             If (filenumber < 1) Or (filenumber > 8) Then
-                Answer = MsgBox("Incorrect file number. Unable to open selected file", 48, FullVersionname & "File open error")
+                Answer = MsgBox("Incorrect file number. Unable to open selected file", MsgBoxStyle.Exclamation, FullVersionname & "File open error")
                 Exit Sub
             Else
                 ' An evaluation install cannot reopen recent files. It only shows the warning.
@@ -275,7 +275,7 @@ ErrSection:
                             If (Answer = MsgBoxResult.Yes) Then 'saves the current file if the user chooses to save the file upon the prompting
                                 savefile(False, 0)
                                 If GetSetting(Get_sVersion(), "Preferences", "InformOnSave", 0) = 1 Then
-                                    MsgBox("Save Complete!", 0, "Save File")
+                                    MsgBox("Save Complete!", MsgBoxStyle.OkOnly, "Save File")
                                 End If
                                 ' Existing children are removed and the Kansas parenting time is
                                 ' reset before the new file is read, so values from the previous
@@ -334,7 +334,7 @@ ErrSection:
                                 'saves the current file if the user chooses to save the file upon the prompting
                                 savefile(True, 0)
                                 If GetSetting(Get_sVersion(), "Preferences", "InformOnSave", 0) = 1 Then
-                                    MsgBox("Save Complete!", 0, "Save File")
+                                    MsgBox("Save Complete!", MsgBoxStyle.OkOnly, "Save File")
                                 End If
                                 If gsVersion = gcKANSAS Then
                                     resetParentingTimeToZero()
@@ -517,7 +517,7 @@ ErrSection:
 
             Exit Sub
 ErrSection:
-            MsgBox("Error " & Err.Number & Chr(13) & Err.Description, 48, FullVersionname & "File open error")
+            MsgBox("Error " & Err.Number & Chr(13) & Err.Description, MsgBoxStyle.Exclamation, FullVersionname & "File open error")
             f1book1.Repaint = True
             gRepaintOff = False
         End Sub
