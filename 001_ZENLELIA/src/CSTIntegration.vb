@@ -202,20 +202,20 @@ Error_Handler:
         '---------------------------------------------------------------------------------------
 
         Dim sProgramType As String
-        Dim iLCK As Integer
+        Dim iTag As Integer
         On Error GoTo Error_Handler
 
         ImportCSTCaseData = False
 
         'find program id
-        For iLCK = 1 To UBound(sOutTags)
+        For iTag = 1 To UBound(sOutTags)
             ' The first "program" tag wins. If there is none, the Select falls to Case Else and
             ' nothing is imported.
-            If sOutTags(iLCK) = "program" Then
-                sProgramType = sOutData(iLCK)
+            If sOutTags(iTag) = "program" Then
+                sProgramType = sOutData(iTag)
                 Exit For
             End If
-        Next iLCK
+        Next iTag
 
         Select Case sProgramType
             ' Only "KS" goes on to the import; every other program shows the message and returns
@@ -263,11 +263,11 @@ Error_Handler:
         ' Procedure : ImportKSCSTCaseData
         ' Date      : 1/21/2017
         '---------------------------------------------------------------------------------------
-        Dim sFromName As String
+        Dim sCaseNum As String
 
         Dim i As Integer, k As Integer, iChildIndex As Integer
         Dim sControlToPutInto As String
-        Dim btmp(6) As Boolean, bHasData As Boolean, bHasName As Boolean
+        Dim btmp(6) As Boolean, bHasBirthdate As Boolean, bHasName As Boolean
         On Error GoTo Error_Handler
 
         ImportKSCSTCaseData = False
@@ -281,13 +281,13 @@ Error_Handler:
 
         For iChildIndex = 1 To 6
             btmp(iChildIndex) = False
-            bHasData = False
+            bHasBirthdate = False
             bHasName = False
             For k = 1 To UBound(sOutTags)
                 If (LCase(Left(sOutTags(k), 6)) = "child" & iChildIndex) Then
                     If (LCase(Right(sOutTags(k), Len(sOutTags(k)) - 6)) = "birthdate") Then
                         If Trim(sOutData(k)) <> "" Then
-                            bHasData = True
+                            bHasBirthdate = True
                         End If
                     Else
                         If LCase(Right(sOutTags(k), Len(sOutTags(k)) - 6)) = "name" Then
@@ -300,7 +300,7 @@ Error_Handler:
             Next
             ' A child counts only when both its name and its birthdate are non-blank; either one
             ' alone is not enough.
-            If (bHasName And bHasData) Then btmp(iChildIndex) = True
+            If (bHasName And bHasBirthdate) Then btmp(iChildIndex) = True
         Next
         'Should now have the array of which children we actually have.
 
@@ -362,7 +362,7 @@ Error_Handler:
         'Start taking out the extra children if a child does not exist
         For i = 1 To UBound(sOutTags)
             If LCase(sOutTags(i)) = "cstcasenum" Then
-                sFromName = sOutData(i)
+                sCaseNum = sOutData(i)
             End If
             If LCase(Left(sOutTags(i), 5)) = "child" Then
                 ' Any tag starting with "child" must have a digit from 0 to 6 as its sixth
@@ -410,8 +410,8 @@ Error_Handler:
     '01/26/2016
     Public Sub ImportFieldIntoF1Book(ByRef sControlName As String, ByRef sFieldValue As String)
 
-        Dim bPsl As Boolean
-        Dim bPwd As Boolean
+        Dim bLocked As Boolean
+        Dim bHidden As Boolean
         On Error GoTo Error_Handler
 
         Cursor.Current = Cursors.WaitCursor
@@ -419,10 +419,10 @@ Error_Handler:
         ' If no defined name matches, the error is swallowed by the handler and the field is
         ' silently skipped.
         F1Book1.Selection = F1Book1.get_DefinedName(sControlName)
-        F1Book1.GetProtection(bPsl, bPwd)
+        F1Book1.GetProtection(bLocked, bHidden)
 
-        ' Nothing is written when GetProtection reports the first flag as set.
-        If Not bPsl Then
+        ' Nothing is written when GetProtection reports the cell locked.
+        If Not bLocked Then
             If sFieldValue <> "" Then
                 If IsNumeric(sFieldValue) Then
                     ' Accounting-style negatives are converted, so "(125)" is stored as "-125".
