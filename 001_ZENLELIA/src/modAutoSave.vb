@@ -107,12 +107,12 @@ L0:
 	
 	Public Sub DoAutoSave(ByRef sVersion As String)
 		
-		Dim lLevel As Object
+		Dim vDefault As Object
 		' Example: interval 10, last save at 9:00, so nothing happens before 9:10.
 		If DateAdd(Microsoft.VisualBasic.DateInterval.Minute, glAUTOSAVEINTERVAL, gdLASTAUTOSAVETIME) > VB.Now Then Exit Sub
 		
 		' With no current file, the timestamp stays unchanged, so the next call checks again.
-		If GetSetting(sVersion, "FILELIST", "Currentfile", lLevel) = "" Then
+		If GetSetting(sVersion, "FILELIST", "Currentfile", vDefault) = "" Then
 			Exit Sub
 		End If
 		
