@@ -90,9 +90,8 @@ ErrHandler:
     ''' Returns "" when there is none.
     ''' </summary>
     Public Function GetCurrentCSTCaseName() As String
-        Dim sName As String = "CSTCASENUM"
         Dim vName As Object
-        vName = GetSpecificField(sName)
+        vName = GetSpecificField("CSTCASENUM")
         If IsDBNull(vName) Then
             GetCurrentCSTCaseName = ""
         Else
