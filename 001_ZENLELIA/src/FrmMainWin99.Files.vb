@@ -25,7 +25,7 @@ Partial Class FrmMainWin99
     ''' </summary>
     Private Sub mnuFileSave_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuFileSave.Click, tbSave.Click
         savefile(GetSetting(Get_sVersion(), "FILELIST", "Currentfile", "") <> "", 0)
-        If Not gbTemp And GetSetting(Get_sVersion(), "Preferences", "InformOnSave", 0) = 1 Then
+        If Not gbSaveCancelled And GetSetting(Get_sVersion(), "Preferences", "InformOnSave", 0) = 1 Then
             MsgBox("Save Complete!", MsgBoxStyle.OkOnly, "Save File")
         End If
     End Sub
@@ -70,9 +70,9 @@ Partial Class FrmMainWin99
     ''' Closing the window asks to save a modified case; a cancelled save dialog keeps it open.
     ''' </summary>
     Private Sub FrmMainWin99_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        gbTemp = False
+        gbSaveCancelled = False
         SaveForChkUpdate()
-        If gbTemp Then
+        If gbSaveCancelled Then
             F1Book1.Modified = True
             eventArgs.Cancel = True
         End If

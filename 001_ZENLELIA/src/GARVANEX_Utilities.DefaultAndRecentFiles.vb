@@ -42,7 +42,7 @@ Partial Module GARVANEX_Utilities
             Dim Err_no As Object
 
 
-            gbTemp = False
+            gbSaveCancelled = False
 
             VersionString = Get_sVersion()
 

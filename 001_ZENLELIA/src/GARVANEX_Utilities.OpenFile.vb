@@ -18,10 +18,10 @@ Partial Module GARVANEX_Utilities
         End If
 
         If nMode <> 0 Then
-            gbTemp = False
+            gbSaveCancelled = False
             SaveForChkUpdate()
             ' The save dialog was cancelled: the case stays, still unsaved.
-            If gbTemp Then
+            If gbSaveCancelled Then
                 F1Book1.Modified = True
                 Exit Sub
             End If

@@ -4,7 +4,7 @@ Option Explicit On
 Partial Module GARVANEX_Utilities
 
     Public gRepaintOff As Boolean
-    Public gbTemp As Boolean
+    Public gbSaveCancelled As Boolean
     
 
     ''' <summary>
@@ -36,7 +36,7 @@ Partial Module GARVANEX_Utilities
         Dim IntLoc As Integer = 1
 
 
-        gbTemp = False
+        gbSaveCancelled = False
         writeLogItem("SaveFile process started", False)
 
         IntLoc = IntLoc + 1
@@ -224,12 +224,12 @@ RETRYFILESAVE:
             ' A cancelled dialog writes nothing and leaves F1Book1.Modified as it was.
             If dlgResult = DialogResult.Cancel Then
                 writeLogItem("SaveFile dialog result - cancel", False)
-                ' gbTemp is True only when the dialog was cancelled. It is reset to False at the
+                ' gbSaveCancelled is True only when the dialog was cancelled. It is reset to False at the
                 ' start and on every path that goes on to save.
-                gbTemp = True
+                gbSaveCancelled = True
                 GoTo Cleanup
             Else
-                gbTemp = False
+                gbSaveCancelled = False
             End If
 
             If bUsingLegacySaveDialog = False Then
@@ -321,7 +321,7 @@ RETRYFILESAVE:
                 End If
             End If
         Else
-            gbTemp = False
+            gbSaveCancelled = False
             filen2 = GetSetting(sVersion, "FILELIST", "Currentfile", "")
 
             IntLoc = IntLoc + 1
