@@ -80,6 +80,10 @@ Public Module Ui
     End Sub
 
     Private Sub OnTick(sender As Object, e As EventArgs)
+        ' A dialog is answered from its own message loop, not from a DoEvents of the program's
+        ' (GetPrefs calls one while frmOptions loads, and the dialog already counts as visible).
+        Dim pump = New Diagnostics.StackTrace().GetFrames().Select(Function(fr) fr.GetMethod().Name).FirstOrDefault(Function(n) n = "DoEvents" OrElse n = "RunLoop")
+        If pump = "DoEvents" Then Exit Sub
         Dim open = Application.OpenForms.Cast(Of Form)().ToList()
         ' The newest dialog is the innermost: the ones under it close only after it does.
         Dim dialog = open.LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Busy.Contains(f))
